@@ -176,7 +176,7 @@ Partial Public Class Form1
                             ButtonRollback.Enabled = True
                         Else
                             If Val(TextBoxAmount.Text) <> 0 Then
-                                TextBoxAmount.Text = Math.Round(Me.TextBoxAmount.Text, dec)
+                                TextBoxAmount.Text = Math.Round(CDbl(Me.TextBoxAmount.Text), dec)
 
                                 TextBoxAmount.SelectionStart = TextBoxAmount.Text.Length
                             End If
@@ -203,7 +203,7 @@ Partial Public Class Form1
                             End If
                             ' Results keep five decimal places, which also settles base-10 log,
                             ' e.g. 1000 gives 3.
-                            Me.TextBoxAmount.Text = Math.Round(TextBoxAmount.Text, 5)
+                            Me.TextBoxAmount.Text = Math.Round(CDbl(TextBoxAmount.Text), 5)
                         Else
                             If Val(TextBoxTotal.Text) <> 0 Then
                                 If trig = "sin" Then

@@ -106,7 +106,7 @@ Partial Public Class Form1
     ''' </summary>
     Private percent As Single = ("0.00")
     Private lastoperation As Integer = 16
-    Private tb As TextBox
+    Public tb As TextBox
     Private CurrentIndex As Integer
     Private datachanged As Boolean
     ''' <summary>

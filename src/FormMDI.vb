@@ -72,7 +72,7 @@ Public Class FormMDI
         End Try
         If decsep = "" Then decsep = "."
 
-        frmCalculator = New FormCalculator
+        frmCalculator = New Form1
         Me.Left = 0
         Me.Top = 0
         Me.Width = 531
@@ -403,7 +403,7 @@ Public Class FormMDI
         If allwindowsopened = False Then
             frmFinance = New FormFinance
             frmFinance2 = New FormFinance2
-            frmTriangle = New FormTriangle
+            frmTriangle = New Form1
             frmTriangle2 = New FormIrrTriangle
             frmArc = New FormArc
             frmConversions = New FormConversions
@@ -445,6 +445,7 @@ Public Class FormMDI
                 Label1.Text = "Geometry - Triangle"
                 frmTriangle.MdiParent = Me
                 frmTriangle.Show()
+                frmTriangle.TabControl1.SelectedTab = frmTriangle.TabPage4
                 frmTriangle.TrigTextBox1.Focus()
                 frmTriangle.tb = frmTriangle.TrigTextBox1
             Case "irrtriangle"
