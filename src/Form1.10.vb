@@ -35,7 +35,13 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ComboBoxCompounding1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBoxCompounding1.SelectedIndexChanged
-
+        ' The list is monthly, quarterly, annually, daily, as Form1_Load adds it.
+        Select Case ComboBoxCompounding1.SelectedIndex
+            Case 0 : Termsoptions3_CheckedChanged(sender, e)
+            Case 1 : Termsoptions2_CheckedChanged(sender, e)
+            Case 2 : Termsoptions1_CheckedChanged(sender, e)
+            Case 3 : Termsoptions4_CheckedChanged(sender, e)
+        End Select
     End Sub
 
     Private Sub TextBoxResult2_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBoxResult2.TextChanged

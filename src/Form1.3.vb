@@ -306,7 +306,7 @@ Partial Public Class Form1
 
     'each button can have its own code or
     'one code can service multiple buttons
-    Private Sub Button1_Mouseup(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button1.MouseUp
+    Private Sub Button1_Mouseup(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         ' The sender must be one of the boxes in b. Array.IndexOf returns -1 for any other
         ' control, and b(-1) would throw.
         Dim num = Array.IndexOf(b, sender)
@@ -355,7 +355,7 @@ Partial Public Class Form1
     End Sub
 
     'frame the button face with a black box line while the mouse button is pressed
-    Private Sub Button1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button1.MouseDown
+    Private Sub Button1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
         Dim num = Array.IndexOf(b, sender)
         b(num).BorderStyle = BorderStyle.FixedSingle

@@ -405,7 +405,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub CosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CosToolStripMenuItem.Click
-        trig = "sin"
+        trig = "cos"
         action(25)
     End Sub
 
