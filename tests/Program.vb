@@ -90,6 +90,22 @@ Module Program
     End Sub
 
     ''' <summary>
+    ''' Reads a private field of a window, such as its keypad boxes b or its data rows.
+    ''' </summary>
+    Function Field(ByVal owner As Object, ByVal name As String) As Object
+        Return owner.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
+    End Function
+
+    ''' <summary>
+    ''' Presses keypad box n of a window with the mouse button given.
+    ''' </summary>
+    Sub Press(ByVal owner As Form, ByVal eventMethod As String, ByVal ParamArray keys() As Integer)
+        For Each n In keys
+            Raise(CType(Field(owner, "b"), PictureBox())(n), eventMethod, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Fails with both values in the message when they differ.
     ''' </summary>
     Sub Expect(ByVal expected As Object, ByVal actual As Object)
