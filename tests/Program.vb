@@ -113,4 +113,13 @@ Module Program
             Throw New Exception("expected <" & CStr(expected) & "> but was <" & CStr(actual) & ">")
         End If
     End Sub
+
+    ''' <summary>
+    ''' Fails unless the text is a number within the tolerance of the expected value.
+    ''' </summary>
+    Sub ExpectNear(ByVal expected As Double, ByVal actual As String, Optional ByVal tolerance As Double = 0.001)
+        If Not IsNumeric(actual) OrElse Math.Abs(CDbl(actual) - expected) > tolerance Then
+            Throw New Exception("expected about " & expected & " but was <" & actual & ">")
+        End If
+    End Sub
 End Module
