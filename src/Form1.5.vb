@@ -670,12 +670,14 @@ Partial Public Class Form1
 
         Array.Clear(data_array, 0, 250)
 
-        ' Setting Text raises TextChanged, which writes back and can raise maxrow, so maxrow is
-        ' reset only after this loop.
+        ' The flag keeps TextChanged from writing the blanks back into data_array, where an empty
+        ' amount would fail to convert in createcflowtable.
+        suspendchanges = True
         For i = 0 To 9
             data1(i).Text = ""
             data2(i).Text = ""
         Next
+        suspendchanges = False
 
         maxrow = 0
         ' Setting Value in code does not raise Scroll, so the boxes were blanked above instead.

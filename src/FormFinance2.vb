@@ -390,10 +390,13 @@ Public Class FormFinance2
         Array.Clear(data_array, 0, 250)
 
 
+        ' As in refreshdata, the blanks are not written back into data_array.
+        suspendchanges = True
         For i As Integer = 0 To 9
             data1(i).Text = ""
             data2(i).Text = ""
         Next
+        suspendchanges = False
 
         maxrow = 0
         ' Setting the value returns the view to the first row. It does not raise Scroll.
