@@ -47,6 +47,10 @@ Public Class ArcTests
         Arc(2, "1.5708", 3, "1.4142")
         ExpectSegment(Boxes(f), 0.05, 1, 90.005, 1.414, 0.293, 0.707, 1.571, 0.285, 6.283)
         Expect(0, Messages.Count)
+        ' The keypad types into the box chosen last.
+        f.ComboBox2.SelectedIndex = 4
+        Press(f, "OnMouseDown", 10, 2, 12, 5, 12, 11, 11, 7)
+        Expect("27", f.TextBoxInput2.Text)
     End Sub
 
     Public Sub SegmentRefusals()

@@ -22,7 +22,10 @@ Public Class CashFlowTests
 
     Public Sub TotalIrrPresentAndFutureValue()
         Dim f = CashFlow()
-        Rows(f, "1", "-1000", "1", "1100")
+        Rows(f, "1", "-1000", "1", "")
+        ' The keypad types the second amount into the row entered last.
+        Raise(CType(Field(f, "data1"), TextBox())(1), "OnEnter", EventArgs.Empty)
+        Press(f, "OnMouseDown", 1, 1, 0, 0)
         f.ButtonTotal.PerformClick()
         Expect("Total Amount (Net) = $100.00", f.TextBoxResult2.Text)
         ' -1000 + 1100 / (1 + r) = 0 at r = 10%.

@@ -7,7 +7,8 @@ Public Class ConversionTests
     Public Sub ConversionTableAndEnterKey()
         Start().MiscellaneousConversionsToolStripMenuItem.PerformClick()
         Dim f = frmConversions
-        f.TextBox1.Text = "100"
+        Raise(f.TextBox1, "OnClick", EventArgs.Empty)
+        Press(f, "OnMouseDown", 1, 0, 0)
         Raise(f.TextBox1, "OnKeyDown", New KeyEventArgs(Keys.Return))
         Dim lines = f.LabelResult.Text.Split(New String() {vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
         Expect(20, lines.Length)

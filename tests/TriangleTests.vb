@@ -115,6 +115,9 @@ Public Class TriangleTests
         Expect("Side:   A=7.071   B=7.071   C=10", f.LabelSides.Text)
         Expect("Area:   25", f.LabelArea.Text)
         Expect(0, Messages.Count)
+        Raise(f.TextBoxSideB, "OnClick", EventArgs.Empty)
+        Press(f, "OnMouseDown", 10, 1, 12, 5)
+        Expect("1.5", f.TextBoxSideB.Text)
         ' An angle of 180 leaves no triangle.
         Solve(f, "3", "4", "180", "001")
         Expect("Calculation error", Messages.Single())
