@@ -8,7 +8,7 @@ Public Class MainWindowTests
     Public Sub AboutShowsVersionAndDemo()
         Start().SboutToolStripMenuItem.PerformClick()
         Expect("About", Captions.Single())
-        Expect(True, Messages.Single().Contains("Version " & Application.ProductVersion))
+        Expect(True, Messages.Single().Contains("Version 1.0.0" & vbCrLf))
         Expect(True, Messages.Single().EndsWith("DEMO VERSION"))
     End Sub
 
