@@ -386,7 +386,8 @@ Partial Public Class Form1
         Select Case name
             Case "TabPage1" : b(25).Image = ImageList2.Images(26) : TextBoxAmount.Focus()
             Case "TabPage3"
-                ' data table
+                ' data table, built on the first visit only
+                If data1(0) IsNot Nothing Then Exit Select
 
                 For x = 0 To 9
                     ' Row x holds two boxes 20 pixels high at Top x*20, the first 80 wide at Left
@@ -415,6 +416,7 @@ Partial Public Class Form1
                     AddHandler data2(x).KeyPress, AddressOf TextBoxData2_KeyPress
                 Next x
             Case "TabPage4"
+                If TrigListBox1.Items.Count > 0 Then Exit Select
                 TrigListBox1.Items.Add("Angle")
                 TrigListBox1.Items.Add("Hypotenuse")
                 TrigListBox1.Items.Add("Adjacent")
@@ -426,6 +428,7 @@ Partial Public Class Form1
                 TrigListBox2.Items.Add("Opposite")
 
             Case "TabPage5"
+                If numtextboxinput1 IsNot Nothing Then numtextboxinput1.Focus() : Exit Select
                 numtextboxinput1 = New NumericTextBox
                 numtextboxinput1.Left = 156
                 numtextboxinput1.Top = 288
@@ -557,52 +560,58 @@ Partial Public Class Form1
         Else
             dueadd = DueDate.EndOfPeriod
         End If
-        If Me.Field0.Text = "" Then
-            periodic_rate = 0
-        Else
-            ' e.g. if periodic_rate is 12 percent per annum then (12/12)/100
-            ' Rate is entered as percent per annum
-            periodic_rate = Me.Field0.Text / periods_per_annum / 100
-        End If
-
-        If Me.Field1.Text = "" Then
-            present_value = 0.0
-        Else
-            present_value = CSng(Me.Field1.Text)
-        End If
-        If Me.Field2.Text = "" Then
-            periodic_payment = 0.0
-        Else
-            ' Field2 is sent as the FV argument, and the financial functions give money paid and
-            ' money received opposite signs. When a present value is given, this amount is negated
-            ' to stand on the other side, e.g. PV 1000 with 500 entered passes -500.
-            If present_value = 0 Then
-                periodic_payment = CSng(Me.Field2.Text)
+        ' Text that does not parse as a number, such as a lone minus sign, is reported instead.
+        Try
+            If Me.Field0.Text = "" Then
+                periodic_rate = 0
             Else
-                periodic_payment = -Me.Field2.Text
+                ' e.g. if periodic_rate is 12 percent per annum then (12/12)/100
+                ' Rate is entered as percent per annum
+                periodic_rate = Me.Field0.Text / periods_per_annum / 100
             End If
 
-        End If
-        If Me.Field3.Text = "" Then
-            future_value = 0.0
-        Else
-            future_value = CSng(Me.Field3.Text)
-        End If
-
-        If Me.Field4.Text = "" Then
-            targetvalue = 0.0
-        Else
-            ' Field4 is sent as the Pmt argument. It keeps its sign only when both the Field2
-            ' value and the present value are zero. This test reads periodic_payment after its
-            ' negation above, so Field2 must be parsed first.
-            If periodic_payment = 0.0 And present_value = 0.0 Then
-                targetvalue = CSng(Me.Field4.Text)
+            If Me.Field1.Text = "" Then
+                present_value = 0.0
             Else
-                targetvalue = -Me.Field4.Text
+                present_value = CSng(Me.Field1.Text)
+            End If
+            If Me.Field2.Text = "" Then
+                periodic_payment = 0.0
+            Else
+                ' Field2 is sent as the FV argument, and the financial functions give money paid and
+                ' money received opposite signs. When a present value is given, this amount is negated
+                ' to stand on the other side, e.g. PV 1000 with 500 entered passes -500.
+                If present_value = 0 Then
+                    periodic_payment = CSng(Me.Field2.Text)
+                Else
+                    periodic_payment = -Me.Field2.Text
+                End If
 
             End If
+            If Me.Field3.Text = "" Then
+                future_value = 0.0
+            Else
+                future_value = CSng(Me.Field3.Text)
+            End If
 
-        End If
+            If Me.Field4.Text = "" Then
+                targetvalue = 0.0
+            Else
+                ' Field4 is sent as the Pmt argument. It keeps its sign only when both the Field2
+                ' value and the present value are zero. This test reads periodic_payment after its
+                ' negation above, so Field2 must be parsed first.
+                If periodic_payment = 0.0 And present_value = 0.0 Then
+                    targetvalue = CSng(Me.Field4.Text)
+                Else
+                    targetvalue = -Me.Field4.Text
+
+                End If
+
+            End If
+        Catch ex As Exception
+            Me.TextBoxResult.Text = "Review input."
+            Exit Function
+        End Try
 
 
         ' The variable names do not match the arguments they feed below. future_value (Field3) is

@@ -85,15 +85,15 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Field0_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Field0.TextChanged
-        ' Only reached when the field is empty or holds one character, so buttons are re-evaluated
-        ' as a field turns blank or non-blank. When Trim removes a lone space, TextChanged is
-        ' raised again with an empty field.
+        ' A lone character is trimmed; when Trim removes a lone space, TextChanged is raised again
+        ' with an empty field. Buttons are re-evaluated on every change, as pasted or filled-in text
+        ' can turn a field non-blank several characters at a time.
         If Field0.Text.Length < 2 Then
             Field0.Text = Field0.Text.Trim
 
 
-            enable()
         End If
+        enable()
     End Sub
 
 
@@ -104,8 +104,8 @@ Partial Public Class Form1
     Private Sub Field1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Field1.TextChanged
         If Field1.Text.Length < 2 Then
             Field1.Text = Field1.Text.Trim
-            enable()
         End If
+        enable()
     End Sub
 
 
@@ -116,8 +116,8 @@ Partial Public Class Form1
     Private Sub Field2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Field2.TextChanged
         If Field2.Text.Length < 2 Then
             Field2.Text = Field2.Text.Trim
-            enable()
         End If
+        enable()
     End Sub
 
     Private Sub Field3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Field3.Click
@@ -127,8 +127,8 @@ Partial Public Class Form1
     Private Sub Field3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Field3.TextChanged
         If Field3.Text.Length < 2 Then
             Field3.Text = Field3.Text.Trim
-            enable()
         End If
+        enable()
     End Sub
 
     Private Sub Field4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Field4.Click
@@ -138,8 +138,8 @@ Partial Public Class Form1
     Private Sub Field4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Field4.TextChanged
         If Field4.Text.Length < 2 Then
             Field4.Text = Field4.Text.Trim
-            enable()
         End If
+        enable()
     End Sub
 
 
@@ -290,7 +290,7 @@ Partial Public Class Form1
         Try
             totalvar = 0
             abstotal = 0
-            Array.Clear(cflowarray, 0, 250)
+            Array.Clear(cflowarray, 0, cflowarray.Length)
 
             llimit = 0
             For i = 0 To maxrow + 1 Step 1
@@ -307,15 +307,16 @@ Partial Public Class Form1
                     cflowarray(i, 0) = data_array(i, 0)
                     termsiterate = data_array(i, 0)
                 End If
-                cflowarray(i, 1) = data_array(i, 1)
+                ' A blank amount, such as a cleared cell or an inserted row, stays 0.
+                If data_array(i, 1) <> "" Then cflowarray(i, 1) = data_array(i, 1)
                 ' Example: period counts 1, 3, 2 give offsets 0, 1, 4 in column 2 and llimit 6.
                 llimit = llimit + termsiterate
 
                 cflowarray(i, 2) = llimit - termsiterate
 
                 totalvar = totalvar + (cflowarray(i, 0) * cflowarray(i, 1))
-                ' abstotal equals totalvar only when no count×amount product is negative; IRRcalc
-                ' uses this to demand mixed signs.
+                ' abstotal equals |totalvar| only when all count×amount products share one sign;
+                ' IRRcalc uses this to demand mixed signs.
                 abstotal = abstotal + Math.Abs(cflowarray(i, 0) * cflowarray(i, 1))
 
             Next
@@ -387,6 +388,7 @@ Partial Public Class Form1
         ' Periodic rate times periods per year gives a nominal annual rate: 1% monthly becomes
         ' 12%.
         irrvar = IRRcalc(interimterms) * interimterms
+        If Single.IsNaN(irrvar) Then Exit Sub
         ' Beyond ±300% a year, the first search is treated as failed and negative rates are tried.
         If Math.Abs(irrvar) > 3 Then
             irrvar = IRRcalc2(interimterms) * interimterms
@@ -406,8 +408,8 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Finds the periodic rate at which the discounted flows net to zero, in 25 halving steps or
-    ''' until |pay| &lt; 0.001. Returns 0 on a table error, on single-sign flows and when the net
-    ''' total is zero.
+    ''' until |pay| &lt; 0.001. Returns NaN on a table error and on single-sign flows, and 0 when the
+    ''' net total is zero.
     ''' </summary>
     Private Function IRRcalc(ByVal termsvar As Integer) As Single
 
@@ -424,11 +426,11 @@ Partial Public Class Form1
         If calcerror = "error" Then
 
             TextBoxResult2.Text = ""
-            Return 0 'dont care
+            Return Single.NaN 'no result
             'at least one negative and one positive
-        ElseIf totalvar = abstotal Then
+        ElseIf Math.Abs(totalvar) = abstotal Then
             MessageBox.Show("You must enter at least one negative amount and one positive amount.", "IRR Calculation", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Return 0 'dont care
+            Return Single.NaN 'no result
 
             'Initialise irr when zero net result
         ElseIf totalvar = 0 Then
@@ -480,8 +482,6 @@ Partial Public Class Form1
                 Next
             End If
 
-            If negins = 1 Then irrvar = -irrvar
-
             Return irrvar
         End If
     End Function
@@ -492,7 +492,7 @@ Partial Public Class Form1
         Dim numberofterms As Integer
 
         LabelPeriod.Text = ""
-        my_int = CSng(TextBoxInterest.Text)
+        If IsNumeric(TextBoxInterest.Text) Then my_int = CSng(TextBoxInterest.Text)
         If my_int = 0 Then
             MessageBox.Show("Please enter the interest rate.", "PV Calculation", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             TextBoxInterest.Focus()
@@ -504,6 +504,7 @@ Partial Public Class Form1
         ' Annual percent becomes a per-period fraction: 6 → 0.06 → 0.005 monthly in PVCalc.
         ' Negated because Financial.PV reports positive payments as a negative value.
         resvar = -PVCalc(my_int / 100, numberofterms)
+        If Single.IsNaN(resvar) Then Exit Sub
         TextBoxResult2.Text = "Present value = " & Format(resvar, "Currency")
 
     End Sub
@@ -545,7 +546,7 @@ Partial Public Class Form1
         cflow_error = createcflowtable()
         If cflow_error = "error" Then
             TextBoxResult2.Text = ""
-            Return 0 'dont care
+            Return Single.NaN 'no result
         End If
 
         intvar = intvar / termsvar
@@ -572,7 +573,7 @@ Partial Public Class Form1
         Dim numberofterms As Integer
 
         LabelPeriod.Text = ""
-        my_int = CSng(TextBoxInterest.Text)
+        If IsNumeric(TextBoxInterest.Text) Then my_int = CSng(TextBoxInterest.Text)
         If my_int = 0 Then
             MessageBox.Show("Please enter the interest rate.", "PV Calculation", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             TextBoxInterest.Focus()
@@ -582,6 +583,7 @@ Partial Public Class Form1
         TextBoxResult2.Text = ""
         numberofterms = calcterms()
         resvar = -FVCalc(my_int / 100, numberofterms)
+        If Single.IsNaN(resvar) Then Exit Sub
         TextBoxResult2.Text = "Future value = " & Format(resvar, "Currency")
     End Sub
 
@@ -601,7 +603,7 @@ Partial Public Class Form1
         cflow_error = createcflowtable()
         If cflow_error = "error" Then
             TextBoxResult2.Text = ""
-            Return 0 'dont care
+            Return Single.NaN 'no result
         End If
 
         intvar = intvar / termsvar
@@ -668,7 +670,7 @@ Partial Public Class Form1
         'clear textfields and data_array
         Dim i As Integer
 
-        Array.Clear(data_array, 0, 250)
+        Array.Clear(data_array, 0, data_array.Length)
 
         ' The flag keeps TextChanged from writing the blanks back into data_array, where an empty
         ' amount would fail to convert in createcflowtable.
@@ -689,7 +691,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' First period number of row ix: 1 plus the counts of earlier rows, a blank counting as 1.
-    ''' Example: counts 1, 3 put row 2 at period 5. Non-numeric text makes CSng throw.
+    ''' Example: counts 1, 3 put row 2 at period 5. Non-numeric text adds no periods.
     ''' </summary>
     Public Function getperiod(ByVal ix As Integer) As Integer
         Dim datas As String
@@ -701,7 +703,7 @@ Partial Public Class Form1
             If datas = "" Then
                 n = n + 1
 
-            Else
+            ElseIf IsNumeric(datas) Then
                 n = n + CSng(data_array(i, 0))
             End If
         Next

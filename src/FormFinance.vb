@@ -210,21 +210,27 @@ Public Partial Class FormFinance
             vdue = 0
         End If
 
-        ' The field text is converted implicitly, so it must parse as a number. For example, 7.5
-        ' compounded monthly gives 7.5 / 12 / 100 = 0.00625 per period.
-        If Field0.Text = "" Then rate = 0 Else rate = (Field0.Text / yeardays) / 100
-        If Field1.Text = "" Then pv = 0 Else pv = Field1.Text
-        ' FV keeps its typed sign only when PV is empty or zero; otherwise it is negated.
-        If Field2.Text = "" Then
-            fv = 0
-        Else : If pv = 0 Then fv = Field2.Text Else fv = -Field2.Text   ' If loan then fv is 0. Otherwise fv is negative.
-        End If
-        If Field3.Text = "" Then periods = 0 Else periods = Field3.Text
-        ' PMT keeps its typed sign only when both PV and FV are zero; otherwise it is negated.
-        If Field4.Text = "" Then
-            pmt = 0
-        Else : If fv = 0 And pv = 0 Then pmt = Field4.Text Else pmt = -Field4.Text  ' If loan then pmt is negative.
-        End If
+        ' The field text is converted implicitly; text that does not parse as a number, such as a
+        ' lone minus sign, is reported instead. For example, 7.5 compounded monthly gives 7.5 / 12
+        ' / 100 = 0.00625 per period.
+        Try
+            If Field0.Text = "" Then rate = 0 Else rate = (Field0.Text / yeardays) / 100
+            If Field1.Text = "" Then pv = 0 Else pv = Field1.Text
+            ' FV keeps its typed sign only when PV is empty or zero; otherwise it is negated.
+            If Field2.Text = "" Then
+                fv = 0
+            Else : If pv = 0 Then fv = Field2.Text Else fv = -Field2.Text   ' If loan then fv is 0. Otherwise fv is negative.
+            End If
+            If Field3.Text = "" Then periods = 0 Else periods = Field3.Text
+            ' PMT keeps its typed sign only when both PV and FV are zero; otherwise it is negated.
+            If Field4.Text = "" Then
+                pmt = 0
+            Else : If fv = 0 And pv = 0 Then pmt = Field4.Text Else pmt = -Field4.Text  ' If loan then pmt is negative.
+            End If
+        Catch ex As Exception
+            TextBoxResult.Text = "Review input."
+            Exit Function
+        End Try
 
         Select Case meth
             ' IRR is only enabled for masks 14, 26, 28 and 30, all of which include the periods
@@ -311,13 +317,14 @@ Public Partial Class FormFinance
     End Sub
 
     Private Sub Field0_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Field0.TextChanged    ' Calc fields determine which buttons are enabled
-        ' enable() only reruns when the text is empty or one character long.
+        ' enable() reruns on every change, as the day calculator or a paste can fill a field
+        ' several characters at a time.
         If Field0.Text.Length < 2 Then
             ' Reassigning trimmed text raises TextChanged again when it differs, so a lone space
             ' becomes "" and the handler runs a second time.
             Field0.Text = Field0.Text.Trim
-            enable()
         End If
+        enable()
     End Sub
 
     Private Sub Field1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Field1.Click    ' Select a NUMERIC field
@@ -327,8 +334,8 @@ Public Partial Class FormFinance
     Private Sub Field1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Field1.TextChanged
         If Field1.Text.Length < 2 Then
             Field1.Text = Field1.Text.Trim
-            enable()
         End If
+        enable()
     End Sub
 
     Private Sub Field2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Field2.Click
@@ -338,8 +345,8 @@ Public Partial Class FormFinance
     Private Sub Field2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Field2.TextChanged
         If Field2.Text.Length < 2 Then
             Field2.Text = Field2.Text.Trim
-            enable()
         End If
+        enable()
     End Sub
 
     Private Sub Field3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Field3.Click
@@ -349,8 +356,8 @@ Public Partial Class FormFinance
     Private Sub Field3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Field3.TextChanged
         If Field3.Text.Length < 2 Then
             Field3.Text = Field3.Text.Trim
-            enable()
         End If
+        enable()
     End Sub
 
     Private Sub Field4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Field4.Click
@@ -360,8 +367,8 @@ Public Partial Class FormFinance
     Private Sub Field4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Field4.TextChanged
         If Field4.Text.Length < 2 Then
             Field4.Text = Field4.Text.Trim
-            enable()
         End If
+        enable()
     End Sub
 
     Private Sub TextBoxResult_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxResult.Enter

@@ -107,7 +107,7 @@ Public Class FormFinance2
         Try
             totalvar = 0
             abstotal = 0
-            Array.Clear(cflowarray, 0, 250)
+            Array.Clear(cflowarray, 0, cflowarray.Length)
             For i As Integer = 0 To maxrow + 1
                 ' A blank period count means one period.
                 If data_array(i, 0) = "" Then
@@ -120,7 +120,8 @@ Public Class FormFinance2
                     cflowarray(i, 0) = CType(data_array(i, 0), Single)
                     yrinc = CType(data_array(i, 0), Single)
                 End If
-                cflowarray(i, 1) = CType(data_array(i, 1), Single)
+                ' A blank amount, such as a cleared cell or an inserted row, stays 0.
+                If data_array(i, 1) <> "" Then cflowarray(i, 1) = CType(data_array(i, 1), Single)
 
                 ' Column 2 is the running offset before this row. For example, counts 3, blank, 2
                 ' give offsets 0, 3, 4.
@@ -187,6 +188,7 @@ Public Class FormFinance2
         ' IRRcalc gives a rate per compounding period, so it is multiplied by periods per year.
         ' For example, 1% monthly × 12 gives 12% per annum.
         IRRvar = IRRcalc(termsvar) * termsvar
+        If Single.IsNaN(IRRvar) Then Exit Sub
         ' Above 300% per annum the first search is taken as failed, and the search starting from a
         ' negative rate is tried.
         If Math.Abs(IRRvar) > 3 Then
@@ -204,7 +206,7 @@ Public Class FormFinance2
     ''' <summary>
     ''' Finds the periodic rate that brings the discounted table to zero. It starts at 2/termsvar
     ''' and moves by a step that halves on each of 25 passes, stopping once |PV| &lt; 0.001. It
-    ''' returns 0 on the error, all-one-sign and zero-total paths.
+    ''' returns NaN on the error and all-one-sign paths, and 0 on the zero-total path.
     ''' </summary>
     Private Function IRRcalc(ByVal termsvar As Integer) As Single
         Dim PVvar As Single
@@ -214,13 +216,14 @@ Public Class FormFinance2
         Dim returnstring As String = createcflowtable()
         If returnstring = "error" Then
             TextBoxResult2.Text = ""
-        ElseIf totalvar = abstotal Then
+            Return Single.NaN
+        ElseIf Math.Abs(totalvar) = abstotal Then
             MessageBox.Show("You must enter at least one negative amount and one positive amount.", "IRR Calculation", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Function
+            Return Single.NaN
         Else
             If totalvar = 0 Then Return (0)
-            ' The amounts are negated when the net total is negative, and the flag is used to
-            ' negate the rate on return.
+            ' The amounts are negated when the net total is negative, which leaves the rate as it
+            ' is.
             If totalvar < 0 Then
                 For i As Integer = 0 To 250
                     cflowarray(i, 1) = cflowarray(i, 1) * (-1)
@@ -249,9 +252,6 @@ Public Class FormFinance2
                     End If
                 Next
             End If
-            If sign = 1 Then
-                cinc = -cinc
-            End If
             Return (cinc)
         End If
     End Function
@@ -273,6 +273,7 @@ Public Class FormFinance2
         ' The Visual Basic PV function returns the opposite sign to the payments, so the result is
         ' negated for display.
         PV = -PVCalc(intvar / 100, termsvar)
+        If Single.IsNaN(PV) Then Exit Sub
         TextBoxResult2.Text = "Present value = " & Format(PV, "Currency")
     End Sub
 
@@ -311,7 +312,7 @@ Public Class FormFinance2
 
         If createcflowtable() = "error" Then
             TextBoxResult2.Text = ""
-            Exit Function
+            Return Single.NaN
         End If
 
         intvar = intvar / termsvar
@@ -343,6 +344,7 @@ Public Class FormFinance2
         Dim termsvar As Integer = calcterms()
 
         FV = -FVCalc(intvar / 100, termsvar)
+        If Single.IsNaN(FV) Then Exit Sub
         TextBoxResult2.Text = "Future value = " & Format(FV, "Currency")
     End Sub
 
@@ -352,7 +354,7 @@ Public Class FormFinance2
 
         If createcflowtable() = "error" Then
             TextBoxResult2.Text = ""
-            Exit Function
+            Return Single.NaN
         End If
 
         ' For example, 6% compounded monthly becomes 0.005 per period.
@@ -387,7 +389,7 @@ Public Class FormFinance2
 
     Private Sub ButtonClear2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonClear2.Click
         'clear cash flow array
-        Array.Clear(data_array, 0, 250)
+        Array.Clear(data_array, 0, data_array.Length)
 
 
         ' As in refreshdata, the blanks are not written back into data_array.
@@ -481,7 +483,7 @@ Public Class FormFinance2
             item = data_array(i, 0)
             If item = "" Then
                 yrvar = yrvar + 1
-            Else
+            ElseIf IsNumeric(item) Then
                 yrvar = yrvar + CType(data_array(i, 0), Single)
             End If
         Next

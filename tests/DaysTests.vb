@@ -18,18 +18,25 @@ Public Class DaysTests
         Start()
         frmCalculator.TabControl1.SelectedTab = frmCalculator.TabPage2
         frmCalculator.ComboBoxCompounding1.SelectedIndex = 3
+        frmCalculator.Field0.Text = "5"
+        frmCalculator.Field1.Text = "1"
         Answer(LeapMonth)
         frmCalculator.ButtonDayCalculator.PerformClick()
         Expect("29", frmCalculator.Field3.Text)
+        ' Rate, PV and the two-digit count filled in at once enable Calc PMT.
+        Expect(True, frmCalculator.Button4.Enabled)
     End Sub
 
     Public Sub DaysLinkFillsFinancePeriodsAndRefuses360DayYear()
         Dim mdi = Start()
         mdi.ButtonMenuFinance.PerformClick()
         frmFinance.ComboBoxCompounding1.SelectedIndex = 3
+        frmFinance.Field0.Text = "5"
+        frmFinance.Field1.Text = "1"
         Answer(LeapMonth)
         Raise(frmFinance.LinkLabelCalcDays, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(frmFinance.LinkLabelCalcDays.Links(0)))
         Expect("29", frmFinance.Field3.Text)
+        Expect(True, frmFinance.Button4.Enabled)
         frmFinance.Field3.Text = ""
         frmFinance.ComboBoxYearDays1.SelectedIndex = 1
         Raise(frmFinance.LinkLabelCalcDays, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(frmFinance.LinkLabelCalcDays.Links(0)))

@@ -37,6 +37,10 @@ Public Class FinanceTests
         Fill(Fields(f), "7.5", "50000", "", "240", "")
         f.Button4.PerformClick()
         Expect("Payment per Month = $402.80", f.TextBoxResult.Text)
+        ' The keys let a lone minus sign through, which is no rate.
+        Fill(Fields(f), "-", "50000", "", "240", "")
+        f.Button4.PerformClick()
+        Expect("Review input.", f.TextBoxResult.Text)
     End Sub
 
     Public Sub PresentFutureValuePeriodsAndRate()
@@ -104,6 +108,9 @@ Public Class FinanceTests
         Fill(Fields(f), "7.5", "50000", "", "240", "")
         f.Button4.PerformClick()
         Expect("Payment per Month = $402.80", f.TextBoxResult.Text)
+        Fill(Fields(f), "7.5", "50000", "", "-", "")
+        f.Button4.PerformClick()
+        Expect("Review input.", f.TextBoxResult.Text)
         ' -ln(1 - 0.00625 * 50000 / 402.8) / ln(1.00625) = 240.00
         Fill(Fields(f), "7.5", "50000", "", "", "402.8")
         f.Button3.PerformClick()
