@@ -396,7 +396,7 @@ Partial Public Class Form1
             ' Val reads leading digits only, so text such as "12abc" passes the check above but
             ' makes CSng or CDbl throw. The Catch then shows the message, and the total, tape and
             ' entry box stay unchanged.
-            If CSng(TextBoxAmount.Text) <> 0 Or (calcmode = "invert") Then
+            If (calcmode = "invert") OrElse CSng(TextBoxAmount.Text) <> 0 Then
                 Select Case calcmode
                     Case "multiply"
                         ' Multiply, percent, divide and invert need an existing total. With a zero
@@ -489,9 +489,9 @@ Partial Public Class Form1
     'memory
     Private Sub ButtonMemory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMemory.Click
         Dim value As Double
-        ' The entry takes priority, then the total, then zero. Val decides which one to use; CDbl
-        ' then parses it.
-        If Val(TextBoxAmount.Text) <> 0 Then
+        ' The entry takes priority, then the total, then zero. Val decides which one to use, and an
+        ' entry that CDbl cannot parse, such as "12abc", falls through to the total.
+        If Val(TextBoxAmount.Text) <> 0 AndAlso IsNumeric(TextBoxAmount.Text) Then
             value = CDbl(TextBoxAmount.Text)
         ElseIf Val(TextBoxTotal.Text) <> 0 Then
             value = CDbl(TextBoxTotal.Text)
@@ -504,7 +504,7 @@ Partial Public Class Form1
     End Sub
     Private Sub ButtonMemory2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMemory2.Click
         Dim value As Double
-        If Val(TextBoxAmount.Text) <> 0 Then
+        If Val(TextBoxAmount.Text) <> 0 AndAlso IsNumeric(TextBoxAmount.Text) Then
             value = CDbl(TextBoxAmount.Text)
         ElseIf Val(TextBoxTotal.Text) <> 0 Then
             value = CDbl(TextBoxTotal.Text)
@@ -518,7 +518,7 @@ Partial Public Class Form1
 
     Private Sub ButtonMemory3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMemory3.Click
         Dim value As Double
-        If Val(TextBoxAmount.Text) <> 0 Then
+        If Val(TextBoxAmount.Text) <> 0 AndAlso IsNumeric(TextBoxAmount.Text) Then
             value = CDbl(TextBoxAmount.Text)
         ElseIf Val(TextBoxTotal.Text) <> 0 Then
             value = CDbl(TextBoxTotal.Text)

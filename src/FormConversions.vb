@@ -258,8 +258,8 @@ Public Class FormConversions
             Exit Sub
         End If
 
-        ' Val reads the leading number, which is kept as Single.
-        n = CSng(Val(d1))
+        ' CSng reads the number with the current decimal separator, as IsNumeric checked it.
+        n = CSng(d1)
 
         ' Each result line is followed by a blank line (CR LF twice).
         result = Chr(13) & Chr(10)

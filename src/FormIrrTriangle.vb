@@ -185,9 +185,11 @@ Public Class FormIrrTriangle
             hB = 0
             hC = 0
             Dim s As Single = (sideA + sideB + sideC) / 2 ' Semiperimeter 
-            ' Heron's formula, rounded to n decimals before the heights are derived from it. For
-            ' 3, 4, 5: s = 6, Area = sqrt(6*3*2*1) = 6, and hA = 12 / 3 = 4.
-            Area = Math.Round(Math.Sqrt(s * (s - sideA) * (s - sideB) * (s - sideC)), n) ' Area calculated as Heron's fomula
+            ' Heron's formula; the heights are derived from it before it is rounded for display. For
+            ' 3, 4, 5: s = 6, Area = sqrt(6*3*2*1) = 6, and hA = 12 / 3 = 4. Sides that break the
+            ' triangle inequality give no area.
+            Area = Math.Sqrt(s * (s - sideA) * (s - sideB) * (s - sideC)) ' Area calculated as Heron's fomula
+            If Double.IsNaN(Area) Then Return False
             hA = Area * 2 / sideA
             hB = Area * 2 / sideB
             hC = Area * 2 / sideC
@@ -217,13 +219,16 @@ Public Class FormIrrTriangle
                 x2 = Math.Sqrt((sideC * sideC) - (hA * hA))
                 anglesum = Math.Acos(x2 / sideC)
                 Ab = (anglesum) * 180 / Math.PI
+                ' When b is the longest side and the angle between a and c is obtuse, the height
+                ' falls outside side a and acos gives the acute supplement.
+                If sideB * sideB > sideA * sideA + sideC * sideC Then Ab = 180 - Ab
                 Ac = 180 - Aa - Ab
                 strAngle = "AB=" & Math.Round(Aa, n) & "   AC=" & Math.Round(Ab, n) & "   BC = " & Math.Round(Ac, n)
             End If
             LabelSides.Text = "Side:   A=" & Math.Round(sideA, n) & "   B=" & Math.Round(sideB, n) & "   C=" & Math.Round(sideC, n)
             LabelHeights.Text = "Height: A=" & Math.Round(hA, n) & "   B=" & Math.Round(hB, n) & "   C=" & Math.Round(hC, n)
             LabelAngles.Text = "Angle:  " & strAngle
-            LabelArea.Text = "Area:   " & Area
+            LabelArea.Text = "Area:   " & Math.Round(Area, n)
             Return True
         Catch ex As Exception
             Return False
@@ -292,6 +297,8 @@ Public Class FormIrrTriangle
             tb.Focus()
             b(n).BorderStyle = BorderStyle.None
         Catch ex As Exception
+            ' The pressed button's frame is cleared here too.
+            If TypeOf sender Is PictureBox Then CType(sender, PictureBox).BorderStyle = BorderStyle.None
             Beep()
         End Try
 
@@ -341,7 +348,6 @@ Public Class FormIrrTriangle
         Dim st As String = e.KeyChar ' Læg tasten i en streng 
         ' Tester at det kun er tal der er indtastet.
         If IsNumeric(st) = False And st <> decsep And Asc(st) <> 8 Then
-            MsgBox("xxx")
             e.Handled = True
         End If
     End Sub

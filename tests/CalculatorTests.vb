@@ -130,6 +130,11 @@ Public Class CalculatorTests
         Expect("42", calc.TextBoxAmount.Text)
         calc.ButtonApply1.PerformClick()
         Expect("7", calc.TextBoxAmount.Text)
+        ' An entry with text after its digits is not a number, so the total is stored.
+        Enter("5", 16)
+        calc.TextBoxAmount.Text = "12abc"
+        calc.ButtonMemory.PerformClick()
+        Expect("5", calc.TextBoxMemory1.Text)
     End Sub
 
     Public Sub KeyboardDrivesTheCalculator()

@@ -35,6 +35,16 @@ Public Class ConversionTests
         f.TextBox1.Text = "x"
         f.ButtonCos.PerformClick()
         Expect("Incorrect value.", Messages.Single())
+        ' Where the decimal separator is a comma, 0,5 is a half.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            f.TextBox1.Text = "0,5"
+            f.ButtonCos.PerformClick()
+            Expect(True, f.LabelResult.Text.Contains("sin = " & vbTab & "0,4794"))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
     End Sub
 
     Public Sub OptionsPageConversionsTrigAndDays()

@@ -35,6 +35,10 @@ Public Class TriangleTests
         f.TrigTextBox2.Text = ""
         f.TrigButton3.PerformClick()
         Expect("You must specify two values.", Messages.Single())
+        ' A second visit to the page adds no second set of choices.
+        f.TabControl1.SelectedTab = f.TabPage1
+        f.TabControl1.SelectedTab = f.TabPage4
+        Expect(4, f.TrigListBox1.Items.Count)
     End Sub
 
     ''' <summary>
@@ -118,6 +122,18 @@ Public Class TriangleTests
         Raise(f.TextBoxSideB, "OnClick", EventArgs.Empty)
         Press(f, "OnMouseDown", 10, 1, 12, 5)
         Expect("1.5", f.TextBoxSideB.Text)
+        ' b longest with an obtuse angle between a and c: cos AC = (9 + 16 - 36) / 24.
+        Solve(f, "3", "6", "4", "000")
+        Expect("Angle:  AB=36.336   AC=117.28   BC = 26.384", f.LabelAngles.Text)
+        ' A refused key in side a is only dropped.
+        Dim key As New KeyPressEventArgs("a"c)
+        Raise(f.TextBoxSideA, "OnKeyPress", key)
+        Expect(True, key.Handled)
+        Expect(0, Messages.Count)
+        ' 1 + 2 is shorter than 10: no triangle.
+        Solve(f, "1", "2", "10", "000")
+        Expect("Calculation error", Messages.Single())
+        Messages.Clear()
         ' An angle of 180 leaves no triangle.
         Solve(f, "3", "4", "180", "001")
         Expect("Calculation error", Messages.Single())
