@@ -140,6 +140,9 @@ Partial Public Class Form1
                 outp.Width = width
                 Dim x As Single = Math.Sqrt(up_guess_rad * up_guess_rad - w_o_2 * w_o_2)
                 If Math.Abs(x) <= 0.00001 Then x = d
+                ' Past a semicircle the centre lies inside the segment, so the apothem counts
+                ' negative, as in archeight.
+                If tmp_ang_d > 180 Then x = -x
                 Dim y As Single = up_guess_rad - x
                 outp.Height = y
                 outp.Radius = up_guess_rad
@@ -172,6 +175,7 @@ Partial Public Class Form1
                 If Math.Abs(x) <= 0.00001 Then
                     x = d
                 End If
+                If angle_d > 180 Then x = -x
                 Dim y As Single = up_guess_rad - x
                 outp.Height = y
                 outp.Radius = up_guess_rad
@@ -303,9 +307,9 @@ Partial Public Class Form1
         Dim step_d As Single
         Dim i As Integer
         Dim d As Single
-        ' The start does not scale with arc: the first radius tried is 0.002 whatever the arc,
-        ' then at most 100 doublings.
-        d = 0.001
+        ' The first radius tried is arc / π, where the arc is a semicircle, then at most 100
+        ' doublings. Smaller radii wrap the arc round the circle and can bracket a false root.
+        d = arc / Math.PI / 2
         up_guess_circ = 0
         arc_o_circ_deg = arc / up_guess_circ * 360
         step_d = d

@@ -136,9 +136,8 @@ Partial Public Class Form1
 
             ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
 
-            If angle >= 180 Then
-                ' Exactly 180 is rejected too, so a given angle always lies strictly between 0 and
-                ' 180.
+            If angle > 180 Then
+                ' Exactly 180, a semicircle, is accepted, so a given angle lies between 0 and 180.
                 MessageBox.Show("Input of Angle value must not exceed 180.", "Input Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
@@ -710,8 +709,9 @@ Partial Public Class Form1
     ''' </summary>
     Sub fill()
         ' Exits before writing anything, so the text boxes keep the zeros calculate wrote and the
-        ' picture keeps its previous image.
-        If outp.Angle > 180 Or outp.Angle < 0 Then
+        ' picture keeps its previous image. An angle that is not a number, from measures that
+        ' form no segment such as a chord longer than the diameter, is refused too.
+        If outp.Angle > 180 Or outp.Angle < 0 Or Single.IsNaN(outp.Angle) Then
             MessageBox.Show("Incorrect data input.  Input results in an angle higher than 180 degrees.", "Data Input", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
@@ -835,7 +835,8 @@ Partial Public Class Form1
             PictureBoxArc.Image = bm
 
         Catch ex As Exception
-
+            ' No picture rather than one of the previous segment.
+            PictureBoxArc.Image = Nothing
         End Try
 
     End Sub

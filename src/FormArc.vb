@@ -220,7 +220,7 @@ Public Class FormArc
     ''' 174) and (173, 174).
     ''' </summary>
     Sub drawarc(ByVal angle As Single)
-        ' Any drawing error is ignored, and the previous image stays in place.
+        ' A drawing error leaves no picture rather than the previous one.
         Try
             angle = angle / 2
             Dim width As Single
@@ -270,6 +270,7 @@ Public Class FormArc
             PictureBoxArc.Image = b
 
         Catch ex As Exception
+            PictureBoxArc.Image = Nothing
         End Try
     End Sub
 
@@ -376,7 +377,7 @@ Public Class FormArc
             If radius < 0 Or cf < 0 Or width < 0 Or height < 0 Or apothem < 0 Or angle < 0 Or arc < 0 Then
                 MessageBox.Show("Negative values are not allowed.", "Input Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
-            ElseIf angle >= 180 Then
+            ElseIf angle > 180 Then
                 MessageBox.Show("Input of Angle value must not exceed 180.", "Input Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             ElseIf radius > 0 And (TextBoxInput1.Text = 0 Or TextBoxInput2.Text = 0) Then
@@ -784,9 +785,9 @@ Public Class FormArc
     ''' Shows outp rounded to three places in the boxes, the summary label and the drawing.
     ''' </summary>
     Sub fill()
-        ' An angle outside 0–180 shows only a message. The output boxes keep the zeros that
-        ' calculate set.
-        If outp.Angle > 180 Or outp.Angle < 0 Then
+        ' An angle outside 0–180, or not a number because the measures form no segment, shows only
+        ' a message. The output boxes keep the zeros that calculate set.
+        If outp.Angle > 180 Or outp.Angle < 0 Or Single.IsNaN(outp.Angle) Then
             MessageBox.Show("Incorrect data input.  Input results in an angle higher than 180 degrees.", "Data Input", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
             TextBoxRadius.Text = CStr(Math.Round(outp.Radius, 3))
@@ -1061,14 +1062,15 @@ Public Class FormArc
 
     ''' <summary>
     ''' Uses the same doubling-then-bisection search as arcwidth, matching the given apothem. The
-    ''' first radius tested is 0.002.
+    ''' first radius tested is arc / π, where the arc is a semicircle; smaller radii wrap the arc
+    ''' round the circle and can bracket a false root.
     ''' </summary>
     Public Function arcap(ByVal arc As Single, ByVal ap As Single) As Boolean
         Dim rad As Single
         Dim angl As Single
         Dim cf As Single
         Dim value As Single = 0
-        Dim radius As Single = 0.001
+        Dim radius As Single = CSng(arc / Math.PI / 2)
         Dim ap1 As Single
         Dim ang As Single
         Dim wid As Single

@@ -46,6 +46,10 @@ Public Class ArcTests
         ' search stops within 0.0001 of the half chord.
         Arc(2, "1.5708", 3, "1.4142")
         ExpectSegment(Boxes(f), 0.05, 1, 90.005, 1.414, 0.293, 0.707, 1.571, 0.285, 6.283)
+        ' Radius 10, angle 170: arc 29.671, apothem 10 * cos 85 = 0.872, chord 19.924, area
+        ' 148.353 - 9.962 * 0.872 = 139.671.
+        Arc(2, "29.6706", 6, "0.871557")
+        ExpectSegment(Boxes(f), 0.01, 10, 170, 19.924, 9.128, 0.872, 29.671, 139.671, 62.832)
         Expect(0, Messages.Count)
         ' The keypad types into the box chosen last.
         f.ComboBox2.SelectedIndex = 4
@@ -54,7 +58,7 @@ Public Class ArcTests
     End Sub
 
     Public Sub SegmentRefusals()
-        Arc(1, "10", 5, "180")
+        Arc(1, "10", 5, "181")
         Expect("Input of Angle value must not exceed 180.", Messages.Last())
         Arc(2, "5", 3, "5")
         Expect("Incompatible input(a).", Messages.Last())
@@ -80,8 +84,15 @@ Public Class ArcTests
         ExpectSegment(Boxes(f), 0.002, 5, 106.26, 8, 2, 3, 9.273, 11.182, 31.416)
         Form1Arc(f, 2, "1.5708", 3, "1.4142")
         ExpectSegment(Boxes(f), 0.05, 1, 90.005, 1.414, 0.293, 0.707, 1.571, 0.285, 6.283)
+        Form1Arc(f, 2, "29.6706", 6, "0.871557")
+        ExpectSegment(Boxes(f), 0.01, 10, 170, 19.924, 9.128, 0.872, 29.671, 139.671, 62.832)
         Expect(0, Messages.Count)
-        Form1Arc(f, 1, "10", 5, "180")
+        ' A second visit to the page keeps its one set of boxes and choices.
+        f.TabControl1.SelectedTab = f.TabPage1
+        f.TabControl1.SelectedTab = f.TabPage5
+        Expect(8, f.ComboBox1.Items.Count)
+        Expect(2, f.TabPage5.Controls.OfType(Of Form1.NumericTextBox)().Count())
+        Form1Arc(f, 1, "10", 5, "181")
         Expect("Input of Angle value must not exceed 180.", Messages.Last())
         Form1Arc(f, 2, "5", 3, "5")
         Expect("Incompatible input*.", Messages.Last())
