@@ -560,7 +560,8 @@ Partial Public Class Form1
         Else
             dueadd = DueDate.EndOfPeriod
         End If
-        ' Text that does not parse as a number, such as a lone minus sign, is reported instead.
+        ' Text that does not parse as a number, such as a lone minus sign, is reported instead, as
+        ' are inputs the financial functions cannot solve.
         Try
             If Me.Field0.Text = "" Then
                 periodic_rate = 0
@@ -608,66 +609,65 @@ Partial Public Class Form1
                 End If
 
             End If
-        Catch ex As Exception
-            Me.TextBoxResult.Text = "Review input."
-            Exit Function
-        End Try
 
 
         ' The variable names do not match the arguments they feed below. future_value (Field3) is
         ' used as the period count, targetvalue (Field4) as the payment, and periodic_payment
         ' (Field2) as the future value.
-        Select Case meth
-            Case "irr"
+            Select Case meth
+                Case "irr"
 
-                ' future_value holds the period count here, and it must be whole, e.g. 36 passes
-                ' but 36.5 stops with the message.
-                If future_value - Int(future_value) <> 0 Then
+                    ' future_value holds the period count here, and it must be whole, e.g. 36 passes
+                    ' but 36.5 stops with the message.
+                    If future_value - Int(future_value) <> 0 Then
 
-                    MsgBox("Fractions of periods are not permitted.", MsgBoxStyle.Exclamation)
+                        MsgBox("Fractions of periods are not permitted.", MsgBoxStyle.Exclamation)
 
-                    Me.Field3.Focus()
-                    Exit Function
+                        Me.Field3.Focus()
+                        Exit Function
 
-                End If
+                    End If
 
-                ' Rate returns a per-period rate, so multiplying by periods_per_annum gives an
-                ' annual rate, e.g. 0.01 monthly times 12 gives 0.12, which the Percent format
-                ' shows as 12.00%.
-                result = Rate([NPer]:=future_value, [Pmt]:=targetvalue, [PV]:=present_value, [FV]:=periodic_payment, [Due]:=dueadd) * periods_per_annum
+                    ' Rate returns a per-period rate, so multiplying by periods_per_annum gives an
+                    ' annual rate, e.g. 0.01 monthly times 12 gives 0.12, which the Percent format
+                    ' shows as 12.00%.
+                    result = Rate([NPer]:=future_value, [Pmt]:=targetvalue, [PV]:=present_value, [FV]:=periodic_payment, [Due]:=dueadd) * periods_per_annum
 
-                ' Annual rates above 3, which Percent shows as 300.00%, are reported as suspect
-                ' input rather than as a result.
-                If result > 3 Then
-                    Me.TextBoxResult.Text = "Check input.  " & Format(result, "Percent") & "+"
-                Else
-                    Me.TextBoxResult.Text = "Rate = " & Format(result, "Percent") & " per annum"
-                End If
-            Case "pv"
-                result = -PV([Rate]:=periodic_rate, [NPer]:=future_value, [Pmt]:=targetvalue, [FV]:=periodic_payment, [Due]:=dueadd)
-                Me.TextBoxResult.Text = "Present value = " & Format(result, "Currency")
-            Case "fv"
-                result = -FV([Rate]:=periodic_rate, [NPer]:=future_value, [Pmt]:=targetvalue, [PV]:=present_value, [Due]:=dueadd)
-                Me.TextBoxResult.Text = "Future value = " & Format(result, "Currency")
-            Case "periods"
-                Application.DoEvents()
-                result = NPer([Rate]:=periodic_rate, [Pmt]:=targetvalue, [PV]:=present_value, [FV]:=periodic_payment, [Due]:=dueadd)
-                ' A negative count is not a usable number of periods, so it is reported as an
-                ' input problem.
-                If result < 0 Then
-                    Me.TextBoxResult.Text = "Review input."
+                    ' Annual rates above 3, which Percent shows as 300.00%, are reported as suspect
+                    ' input rather than as a result.
+                    If result > 3 Then
+                        Me.TextBoxResult.Text = "Check input.  " & Format(result, "Percent") & "+"
+                    Else
+                        Me.TextBoxResult.Text = "Rate = " & Format(result, "Percent") & " per annum"
+                    End If
+                Case "pv"
+                    result = -PV([Rate]:=periodic_rate, [NPer]:=future_value, [Pmt]:=targetvalue, [FV]:=periodic_payment, [Due]:=dueadd)
+                    Me.TextBoxResult.Text = "Present value = " & Format(result, "Currency")
+                Case "fv"
+                    result = -FV([Rate]:=periodic_rate, [NPer]:=future_value, [Pmt]:=targetvalue, [PV]:=present_value, [Due]:=dueadd)
+                    Me.TextBoxResult.Text = "Future value = " & Format(result, "Currency")
+                Case "periods"
+                    Application.DoEvents()
+                    result = NPer([Rate]:=periodic_rate, [Pmt]:=targetvalue, [PV]:=present_value, [FV]:=periodic_payment, [Due]:=dueadd)
+                    ' A negative count is not a usable number of periods, so it is reported as an
+                    ' input problem.
+                    If result < 0 Then
+                        Me.TextBoxResult.Text = "Review input."
 
-                Else
-                    Me.TextBoxResult.Text = "Periods = " & Format(result, "Standard") & " " & LCase(periods_str)
-                End If
-            Case "pmt"
-                result = -Pmt([Rate]:=periodic_rate, [NPer]:=future_value, [PV]:=present_value, [FV]:=periodic_payment, [Due]:=dueadd)
+                    Else
+                        Me.TextBoxResult.Text = "Periods = " & Format(result, "Standard") & " " & LCase(periods_str)
+                    End If
+                Case "pmt"
+                    result = -Pmt([Rate]:=periodic_rate, [NPer]:=future_value, [PV]:=present_value, [FV]:=periodic_payment, [Due]:=dueadd)
 
-                ' periods_str must hold at least one character. Its last character is dropped to
-                ' turn the plural label into a singular one, e.g. "Months" gives "Month".
-                Me.TextBoxResult.Text = "Payment per " & periods_str.Substring(0, periods_str.Length - 1) & " = " & Format(result, "Currency")
+                    ' periods_str must hold at least one character. Its last character is dropped to
+                    ' turn the plural label into a singular one, e.g. "Months" gives "Month".
+                    Me.TextBoxResult.Text = "Payment per " & periods_str.Substring(0, periods_str.Length - 1) & " = " & Format(result, "Currency")
 
-        End Select
+            End Select
+        Catch ex As Exception
+            Me.TextBoxResult.Text = "Review input."
+        End Try
 
 
     End Function

@@ -211,8 +211,8 @@ Public Partial Class FormFinance
         End If
 
         ' The field text is converted implicitly; text that does not parse as a number, such as a
-        ' lone minus sign, is reported instead. For example, 7.5 compounded monthly gives 7.5 / 12
-        ' / 100 = 0.00625 per period.
+        ' lone minus sign, is reported instead, as are inputs the Financial functions cannot solve.
+        ' For example, 7.5 compounded monthly gives 7.5 / 12 / 100 = 0.00625 per period.
         Try
             If Field0.Text = "" Then rate = 0 Else rate = (Field0.Text / yeardays) / 100
             If Field1.Text = "" Then pv = 0 Else pv = Field1.Text
@@ -227,52 +227,51 @@ Public Partial Class FormFinance
                 pmt = 0
             Else : If fv = 0 And pv = 0 Then pmt = Field4.Text Else pmt = -Field4.Text  ' If loan then pmt is negative.
             End If
+
+            Select Case meth
+                ' IRR is only enabled for masks 14, 26, 28 and 30, all of which include the periods
+                ' field.
+                Case "irr"
+                    If periods - Int(periods) <> 0 Then
+                        MsgBox("Fractions of periods are not permitted.", MsgBoxStyle.Exclamation)
+                        Field3.Focus() : Exit Function
+                    End If
+                    ' The per-period rate is scaled to a nominal annual rate, with 0.1 as the starting
+                    ' guess. For example, 0.01 monthly × 12 = 0.12, shown as 12.00%.
+                    result = Financial.Rate(periods, pmt, pv, fv, vdue, 0.1) * yeardays
+                    ' 3 means an annual rate above 300%.
+                    If result > 3 Then
+                        TextBoxResult.Text = "Check input.  " & Format(result, "Percent") & "+"
+                    Else
+                        TextBoxResult.Text = "Rate = " & Format(result, "Percent") & " per annum"
+                    End If
+                Case "pv"
+                    ' The Financial results carry the opposite sign to the inputs, so they are negated
+                    ' here to show positive amounts.
+                    result = -Financial.PV(rate, periods, pmt, fv, vdue)
+                    TextBoxResult.Text = "Present value = " & Format(result, "Currency")
+                Case "fv"
+                    result = -Financial.FV(rate, periods, pmt, pv, vdue)
+                    TextBoxResult.Text = "Future value = " & Format(result, "Currency")
+                Case "periods"
+                    Application.DoEvents()
+                    result = Financial.NPer(rate, pmt, pv, fv, vdue)
+                    ' A negative period count comes from inputs whose signs or sizes cannot reach the
+                    ' target.
+                    If result < 0 Then
+                        TextBoxResult.Text = "Review input."
+                    Else
+                        TextBoxResult.Text = "Periods = " & Format(result, "Standard") & " " & LCase(periods_str)
+                    End If
+                Case "pmt"
+                    ' For example, a rate of 0.00625 over 240 periods with PV 50000 gives about
+                    ' -402.80, which is shown as "Payment per Month = $402.80".
+                    result = -Financial.Pmt(rate, periods, pv, fv, vdue)
+                    TextBoxResult.Text = "Payment per " & periods_str.Substring(0, periods_str.Length - 1) & " = " & Format(result, "Currency")
+            End Select
         Catch ex As Exception
             TextBoxResult.Text = "Review input."
-            Exit Function
         End Try
-
-        Select Case meth
-            ' IRR is only enabled for masks 14, 26, 28 and 30, all of which include the periods
-            ' field.
-            Case "irr"
-                If periods - Int(periods) <> 0 Then
-                    MsgBox("Fractions of periods are not permitted.", MsgBoxStyle.Exclamation)
-                    Field3.Focus() : Exit Function
-                End If
-                ' The per-period rate is scaled to a nominal annual rate, with 0.1 as the starting
-                ' guess. For example, 0.01 monthly × 12 = 0.12, shown as 12.00%.
-                result = Financial.Rate(periods, pmt, pv, fv, vdue, 0.1) * yeardays
-                ' 3 means an annual rate above 300%.
-                If result > 3 Then
-                    TextBoxResult.Text = "Check input.  " & Format(result, "Percent") & "+"
-                Else
-                    TextBoxResult.Text = "Rate = " & Format(result, "Percent") & " per annum"
-                End If
-            Case "pv"
-                ' The Financial results carry the opposite sign to the inputs, so they are negated
-                ' here to show positive amounts.
-                result = -Financial.PV(rate, periods, pmt, fv, vdue)
-                TextBoxResult.Text = "Present value = " & Format(result, "Currency")
-            Case "fv"
-                result = -Financial.FV(rate, periods, pmt, pv, vdue)
-                TextBoxResult.Text = "Future value = " & Format(result, "Currency")
-            Case "periods"
-                Application.DoEvents()
-                result = Financial.NPer(rate, pmt, pv, fv, vdue)
-                ' A negative period count comes from inputs whose signs or sizes cannot reach the
-                ' target.
-                If result < 0 Then
-                    TextBoxResult.Text = "Review input."
-                Else
-                    TextBoxResult.Text = "Periods = " & Format(result, "Standard") & " " & LCase(periods_str)
-                End If
-            Case "pmt"
-                ' For example, a rate of 0.00625 over 240 periods with PV 50000 gives about
-                ' -402.80, which is shown as "Payment per Month = $402.80".
-                result = -Financial.Pmt(rate, periods, pv, fv, vdue)
-                TextBoxResult.Text = "Payment per " & periods_str.Substring(0, periods_str.Length - 1) & " = " & Format(result, "Currency")
-        End Select
     End Function
     ''' <summary>
     ''' Builds a bitmask of the filled fields: rate = 1, PV = 2, FV = 4, periods = 8, PMT = 16.

@@ -41,6 +41,10 @@ Public Class FinanceTests
         Fill(Fields(f), "-", "50000", "", "240", "")
         f.Button4.PerformClick()
         Expect("Review input.", f.TextBoxResult.Text)
+        ' 300 a month never pays off 50000 at 7.5%, whose interest alone is 312.50.
+        Fill(Fields(f), "7.5", "50000", "", "", "300")
+        f.Button3.PerformClick()
+        Expect("Review input.", f.TextBoxResult.Text)
     End Sub
 
     Public Sub PresentFutureValuePeriodsAndRate()
@@ -110,6 +114,9 @@ Public Class FinanceTests
         Expect("Payment per Month = $402.80", f.TextBoxResult.Text)
         Fill(Fields(f), "7.5", "50000", "", "-", "")
         f.Button4.PerformClick()
+        Expect("Review input.", f.TextBoxResult.Text)
+        Fill(Fields(f), "7.5", "50000", "", "", "300")
+        f.Button3.PerformClick()
         Expect("Review input.", f.TextBoxResult.Text)
         ' -ln(1 - 0.00625 * 50000 / 402.8) / ln(1.00625) = 240.00
         Fill(Fields(f), "7.5", "50000", "", "", "402.8")
