@@ -34,7 +34,7 @@ Partial Class FormMDI
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.ToolStripStatusLabel2 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.TrigButtonClose = New System.Windows.Forms.Button()
+        Me.ButtonClose = New System.Windows.Forms.Button()
         Me.ContextMenuStripHelp = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.HelpToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
@@ -42,7 +42,7 @@ Partial Class FormMDI
         Me.UpdateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CompanyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator()
-        Me.SboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator()
         Me.RegisterToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ContextMenuStripGeometry = New System.Windows.Forms.ContextMenuStrip(Me.components)
@@ -175,22 +175,22 @@ Partial Class FormMDI
         Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(138, 17)
         Me.ToolStripStatusLabel1.Text = "Always review the results."
         '
-        'TrigButtonClose
+        'ButtonClose
         '
-        Me.TrigButtonClose.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.TrigButtonClose.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.TrigButtonClose.Location = New System.Drawing.Point(592, 411)
-        Me.TrigButtonClose.Name = "TrigButtonClose"
-        Me.TrigButtonClose.Size = New System.Drawing.Size(80, 24)
-        Me.TrigButtonClose.TabIndex = 123
-        Me.TrigButtonClose.TabStop = False
-        Me.TrigButtonClose.Text = "Close"
-        Me.TrigButtonClose.Visible = False
+        Me.ButtonClose.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ButtonClose.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.ButtonClose.Location = New System.Drawing.Point(592, 411)
+        Me.ButtonClose.Name = "ButtonClose"
+        Me.ButtonClose.Size = New System.Drawing.Size(80, 24)
+        Me.ButtonClose.TabIndex = 123
+        Me.ButtonClose.TabStop = False
+        Me.ButtonClose.Text = "Close"
+        Me.ButtonClose.Visible = False
         '
         'ContextMenuStripHelp
         '
         Me.ContextMenuStripHelp.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ContextMenuStripHelp.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HelpToolStripMenuItem2, Me.ToolStripSeparator6, Me.FAQToolStripMenuItem, Me.UpdateToolStripMenuItem, Me.CompanyToolStripMenuItem, Me.ToolStripSeparator7, Me.SboutToolStripMenuItem, Me.ToolStripSeparator8, Me.RegisterToolStripMenuItem1})
+        Me.ContextMenuStripHelp.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HelpToolStripMenuItem2, Me.ToolStripSeparator6, Me.FAQToolStripMenuItem, Me.UpdateToolStripMenuItem, Me.CompanyToolStripMenuItem, Me.ToolStripSeparator7, Me.AboutToolStripMenuItem, Me.ToolStripSeparator8, Me.RegisterToolStripMenuItem1})
         Me.ContextMenuStripHelp.Name = "ContextMenuStripHelp"
         Me.ContextMenuStripHelp.Size = New System.Drawing.Size(304, 178)
         '
@@ -228,11 +228,11 @@ Partial Class FormMDI
         Me.ToolStripSeparator7.Name = "ToolStripSeparator7"
         Me.ToolStripSeparator7.Size = New System.Drawing.Size(300, 6)
         '
-        'SboutToolStripMenuItem
+        'AboutToolStripMenuItem
         '
-        Me.SboutToolStripMenuItem.Name = "SboutToolStripMenuItem"
-        Me.SboutToolStripMenuItem.Size = New System.Drawing.Size(303, 26)
-        Me.SboutToolStripMenuItem.Text = "About"
+        Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
+        Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(303, 26)
+        Me.AboutToolStripMenuItem.Text = "About"
         '
         'ToolStripSeparator8
         '
@@ -331,7 +331,7 @@ Partial Class FormMDI
         Me.Controls.Add(Me.LinkLabelKeys)
         Me.Controls.Add(Me.LinkLabelCopyPaste)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.TrigButtonClose)
+        Me.Controls.Add(Me.ButtonClose)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.PanelMenu)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -360,7 +360,7 @@ Partial Class FormMDI
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents TrigButtonClose As System.Windows.Forms.Button
+    Friend WithEvents ButtonClose As System.Windows.Forms.Button
     Friend WithEvents ContextMenuStripHelp As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents HelpToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
@@ -368,7 +368,7 @@ Partial Class FormMDI
     Friend WithEvents UpdateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CompanyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents SboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents RegisterToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextMenuStripGeometry As System.Windows.Forms.ContextMenuStrip

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports System.Drawing
 Imports System.Drawing.Drawing2D
 Public Class FormMDI
-    Dim bdr1 As Boolean = False
+    Dim hovered As Boolean = False
     Private Sub FormMDI_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Application.DoEvents()
         If startupdone = False Then
@@ -80,29 +80,27 @@ Public Class FormMDI
 
     End Sub
     Private Sub ButtonMenuCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMenuCalc.Click
-        bdr1 = False
+        hovered = False
         openwindow("calc")
     End Sub
-    Private Sub ButtonMenuFile_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMenuCalc.MouseEnter
-        bdr1 = True
+    Private Sub ButtonMenuCalc_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMenuCalc.MouseEnter
+        hovered = True
         ButtonMenuCalc.Refresh()
     End Sub
-    Private Sub ButtonMenuFile_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMenuCalc.MouseLeave
-        bdr1 = False
+    Private Sub ButtonMenuCalc_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMenuCalc.MouseLeave
+        hovered = False
         ButtonMenuCalc.Refresh()
     End Sub
-    Private Sub ButtonMenuFile_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles ButtonMenuCalc.Paint
+    Private Sub ButtonMenuCalc_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles ButtonMenuCalc.Paint
         Try
             If ButtonMenuCalc.Enabled Then
                 Dim myPen As Pen
                 Dim myPen2 As Pen
-                If bdr1 Then
-                    myPen = New Pen(System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(15, Byte), Integer),
-                    CType(CType(175, Byte), Integer), CType(CType(250, Byte), Integer)), 1)
+                If hovered Then
+                    myPen = New Pen(System.Drawing.Color.FromArgb(255, 15, 175, 250), 1)
                     e.Graphics.DrawRectangle(myPen, New Rectangle(0, 0, 79, 39))
                 Else
-                    myPen2 = New Pen(System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(12, Byte), Integer),
-                    CType(CType(95, Byte), Integer), CType(CType(161, Byte), Integer)), 1)
+                    myPen2 = New Pen(System.Drawing.Color.FromArgb(255, 12, 95, 161), 1)
                     e.Graphics.DrawRectangle(myPen2, New Rectangle(0, 0, 79, 39))
                 End If
             End If
@@ -110,16 +108,16 @@ Public Class FormMDI
 
         End Try
     End Sub
-    Private Sub ButtonMenuFinace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMenuFinance.Click
-        bdr1 = False
+    Private Sub ButtonMenuFinance_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMenuFinance.Click
+        hovered = False
         openwindow("finance")
     End Sub
     Private Sub ButtonMenuFinance_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMenuFinance.MouseEnter
-        bdr1 = True
+        hovered = True
         ButtonMenuFinance.Refresh()
     End Sub
     Private Sub ButtonMenuFinance_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMenuFinance.MouseLeave
-        bdr1 = False
+        hovered = False
         ButtonMenuFinance.Refresh()
     End Sub
     Private Sub ButtonMenuFinance_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles ButtonMenuFinance.Paint
@@ -127,13 +125,11 @@ Public Class FormMDI
             If ButtonMenuFinance.Enabled Then
                 Dim myPen As Pen
                 Dim myPen2 As Pen
-                If bdr1 Then
-                    myPen = New Pen(System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(15, Byte), Integer),
-                    CType(CType(175, Byte), Integer), CType(CType(250, Byte), Integer)), 1)
+                If hovered Then
+                    myPen = New Pen(System.Drawing.Color.FromArgb(255, 15, 175, 250), 1)
                     e.Graphics.DrawRectangle(myPen, New Rectangle(0, 0, 79, 39))
                 Else
-                    myPen2 = New Pen(System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(12, Byte), Integer),
-                    CType(CType(95, Byte), Integer), CType(CType(161, Byte), Integer)), 1)
+                    myPen2 = New Pen(System.Drawing.Color.FromArgb(255, 12, 95, 161), 1)
                     e.Graphics.DrawRectangle(myPen2, New Rectangle(0, 0, 79, 39))
                 End If
             End If
@@ -141,16 +137,16 @@ Public Class FormMDI
 
         End Try
     End Sub
-    Private Sub ButtonMenuFinace2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMenuFinance2.Click
-        bdr1 = False
+    Private Sub ButtonMenuFinance2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMenuFinance2.Click
+        hovered = False
         openwindow("finance2")
     End Sub
     Private Sub ButtonMenuFinance2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMenuFinance2.MouseEnter
-        bdr1 = True
+        hovered = True
         ButtonMenuFinance2.Refresh()
     End Sub
     Private Sub ButtonMenuFinance2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMenuFinance2.MouseLeave
-        bdr1 = False
+        hovered = False
         ButtonMenuFinance2.Refresh()
     End Sub
     Private Sub ButtonMenuFinance2_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles ButtonMenuFinance2.Paint
@@ -158,13 +154,11 @@ Public Class FormMDI
             If ButtonMenuFinance2.Enabled Then
                 Dim myPen As Pen
                 Dim myPen2 As Pen
-                If bdr1 Then
-                    myPen = New Pen(System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(15, Byte), Integer),
-                    CType(CType(175, Byte), Integer), CType(CType(250, Byte), Integer)), 1)
+                If hovered Then
+                    myPen = New Pen(System.Drawing.Color.FromArgb(255, 15, 175, 250), 1)
                     e.Graphics.DrawRectangle(myPen, New Rectangle(0, 0, 79, 39))
                 Else
-                    myPen2 = New Pen(System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(12, Byte), Integer),
-                    CType(CType(95, Byte), Integer), CType(CType(161, Byte), Integer)), 1)
+                    myPen2 = New Pen(System.Drawing.Color.FromArgb(255, 12, 95, 161), 1)
                     e.Graphics.DrawRectangle(myPen2, New Rectangle(0, 0, 79, 39))
                 End If
             End If
@@ -173,16 +167,16 @@ Public Class FormMDI
         End Try
     End Sub
     Private Sub ButtonMenuGeometry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMenuGeometry.Click
-        bdr1 = False
+        hovered = False
         ContextMenuStripGeometry.Show(Me.Left + ButtonMenuGeometry.Left + 8, Me.Top + PanelMenu.Height + 10)
         PanelMenu.Focus()
     End Sub
     Private Sub ButtonMenuGeometry_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMenuGeometry.MouseEnter
-        bdr1 = True
+        hovered = True
         ButtonMenuGeometry.Refresh()
     End Sub
     Private Sub ButtonMenuGeometry_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMenuGeometry.MouseLeave
-        bdr1 = False
+        hovered = False
         ButtonMenuGeometry.Refresh()
     End Sub
     Private Sub ButtonMenuGeometry_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles ButtonMenuGeometry.Paint
@@ -191,13 +185,11 @@ Public Class FormMDI
 
                 Dim myPen As Pen
                 Dim myPen2 As Pen
-                If bdr1 Then
-                    myPen = New Pen(System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(15, Byte), Integer),
-                    CType(CType(175, Byte), Integer), CType(CType(250, Byte), Integer)), 1)
+                If hovered Then
+                    myPen = New Pen(System.Drawing.Color.FromArgb(255, 15, 175, 250), 1)
                     e.Graphics.DrawRectangle(myPen, New Rectangle(0, 0, 79, 39))
                 Else
-                    myPen2 = New Pen(System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(12, Byte), Integer),
-                    CType(CType(95, Byte), Integer), CType(CType(161, Byte), Integer)), 1)
+                    myPen2 = New Pen(System.Drawing.Color.FromArgb(255, 12, 95, 161), 1)
                     e.Graphics.DrawRectangle(myPen2, New Rectangle(0, 0, 79, 39))
                 End If
             End If
@@ -206,16 +198,16 @@ Public Class FormMDI
         End Try
     End Sub
     Private Sub ButtonMenuOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMenuOptions.Click
-        bdr1 = False
+        hovered = False
         ContextMenuStripOptions.Show(Me.Left + ButtonMenuOptions.Left + 8, Me.Top + PanelMenu.Height + 10)
         PanelMenu.Focus()
     End Sub
     Private Sub ButtonMenuOptions_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMenuOptions.MouseEnter
-        bdr1 = True
+        hovered = True
         ButtonMenuOptions.Refresh()
     End Sub
     Private Sub ButtonMenuOptions_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMenuOptions.MouseLeave
-        bdr1 = False
+        hovered = False
         ButtonMenuOptions.Refresh()
     End Sub
     Private Sub ButtonMenuOptions_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles ButtonMenuOptions.Paint
@@ -223,13 +215,11 @@ Public Class FormMDI
             If ButtonMenuOptions.Enabled Then
                 Dim myPen As Pen
                 Dim myPen2 As Pen
-                If bdr1 Then
-                    myPen = New Pen(System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(15, Byte), Integer),
-                    CType(CType(175, Byte), Integer), CType(CType(250, Byte), Integer)), 1)
+                If hovered Then
+                    myPen = New Pen(System.Drawing.Color.FromArgb(255, 15, 175, 250), 1)
                     e.Graphics.DrawRectangle(myPen, New Rectangle(0, 0, 79, 39))
                 Else
-                    myPen2 = New Pen(System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(12, Byte), Integer),
-                    CType(CType(95, Byte), Integer), CType(CType(161, Byte), Integer)), 1)
+                    myPen2 = New Pen(System.Drawing.Color.FromArgb(255, 12, 95, 161), 1)
                     e.Graphics.DrawRectangle(myPen2, New Rectangle(0, 0, 79, 39))
                 End If
             End If
@@ -238,16 +228,16 @@ Public Class FormMDI
         End Try
     End Sub
     Private Sub ButtonMenuHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMenuHelp.Click
-        bdr1 = False
+        hovered = False
         ContextMenuStripHelp.Show(Me.Left + ButtonMenuHelp.Left + 8, Me.Top + PanelMenu.Height + 10)
         PanelMenu.Focus()
     End Sub
     Private Sub ButtonMenuHelp_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMenuHelp.MouseEnter
-        bdr1 = True
+        hovered = True
         ButtonMenuHelp.Refresh()
     End Sub
     Private Sub ButtonMenuHelp_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMenuHelp.MouseLeave
-        bdr1 = False
+        hovered = False
         ButtonMenuHelp.Refresh()
     End Sub
     Private Sub ButtonMenuHelp_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles ButtonMenuHelp.Paint
@@ -255,13 +245,11 @@ Public Class FormMDI
             If ButtonMenuHelp.Enabled Then
                 Dim myPen As Pen
                 Dim myPen2 As Pen
-                If bdr1 Then
-                    myPen = New Pen(System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(15, Byte), Integer),
-                    CType(CType(175, Byte), Integer), CType(CType(250, Byte), Integer)), 1)
+                If hovered Then
+                    myPen = New Pen(System.Drawing.Color.FromArgb(255, 15, 175, 250), 1)
                     e.Graphics.DrawRectangle(myPen, New Rectangle(0, 0, 79, 39))
                 Else
-                    myPen2 = New Pen(System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(12, Byte), Integer),
-                    CType(CType(95, Byte), Integer), CType(CType(161, Byte), Integer)), 1)
+                    myPen2 = New Pen(System.Drawing.Color.FromArgb(255, 12, 95, 161), 1)
                     e.Graphics.DrawRectangle(myPen2, New Rectangle(0, 0, 79, 39))
                 End If
             End If
@@ -269,7 +257,7 @@ Public Class FormMDI
 
         End Try
     End Sub
-    Private Sub TrigButtonClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrigButtonClose.Click
+    Private Sub ButtonClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonClose.Click
         closeit()
         Application.DoEvents()
         End
@@ -329,7 +317,7 @@ Public Class FormMDI
 
         End Try
     End Sub
-    Private Sub SboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SboutToolStripMenuItem.Click
+    Private Sub SboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         Dim mystr As String
 
         Try

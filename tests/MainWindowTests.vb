@@ -6,7 +6,7 @@ Imports System.Linq
 ''' </summary>
 Public Class MainWindowTests
     Public Sub AboutShowsVersionAndDemo()
-        Start().SboutToolStripMenuItem.PerformClick()
+        Start().AboutToolStripMenuItem.PerformClick()
         Expect("About", Captions.Single())
         Expect(True, Messages.Single().Contains("Version 1.0.0" & vbCrLf))
         Expect(True, Messages.Single().EndsWith("DEMO VERSION"))
