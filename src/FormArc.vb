@@ -7,7 +7,7 @@ Public Class FormArc
         TextBoxInput1.Focus()
     End Sub
 
-    Private Sub FormTriangle2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FormArc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Me.Width = 510
         Me.Height = 380
@@ -48,9 +48,9 @@ Public Class FormArc
         ' top row, then 4–6 and 1–3. 0, decimal and minus make the fourth row, and 11 and 10 the
         ' fifth. Each tile's index in b is the value ButtonNr_MouseDown acts on, so reordering b
         ' changes what the keys type.
-        Dim butto As Integer = 46
-        Dim sticky As Integer = 6
-        Dim stuck As Integer = 6
+        Dim buttonWidth As Integer = 46
+        Dim leftMargin As Integer = 6
+        Dim topMargin As Integer = 6
         Panel1.Width = 149
         Panel1.Height = 240
         For n As Integer = 0 To 14
@@ -60,114 +60,114 @@ Public Class FormArc
 
             Select Case n
                 Case 0
-                    b(n).Left = sticky
-                    b(n).Top = stuck + butto * 3
-                    b(n).Width = butto - 2
-                    b(n).Height = butto - 2
+                    b(n).Left = leftMargin
+                    b(n).Top = topMargin + buttonWidth * 3
+                    b(n).Width = buttonWidth - 2
+                    b(n).Height = buttonWidth - 2
                     b(n).Image = frmCalculator.ImageList2.Images(n)
                     b(n).Visible = True
                     Panel1.Controls.Add(b(n))
                 Case 1
-                    b(n).Left = sticky
-                    b(n).Top = stuck + butto * 2
-                    b(n).Width = butto - 2
-                    b(n).Height = butto - 2
+                    b(n).Left = leftMargin
+                    b(n).Top = topMargin + buttonWidth * 2
+                    b(n).Width = buttonWidth - 2
+                    b(n).Height = buttonWidth - 2
                     b(n).Image = frmCalculator.ImageList2.Images(n)
                     b(n).Visible = True
                     Panel1.Controls.Add(b(n))
                 Case 2
-                    b(n).Left = sticky + butto
-                    b(n).Top = stuck + butto * 2
-                    b(n).Width = butto - 2
-                    b(n).Height = butto - 2
+                    b(n).Left = leftMargin + buttonWidth
+                    b(n).Top = topMargin + buttonWidth * 2
+                    b(n).Width = buttonWidth - 2
+                    b(n).Height = buttonWidth - 2
                     b(n).Image = frmCalculator.ImageList2.Images(n)
                     b(n).Visible = True
                     Panel1.Controls.Add(b(n))
                 Case 3
-                    b(n).Left = sticky + butto * 2
-                    b(n).Top = stuck + butto * 2
-                    b(n).Width = butto - 2
-                    b(n).Height = butto - 2
+                    b(n).Left = leftMargin + buttonWidth * 2
+                    b(n).Top = topMargin + buttonWidth * 2
+                    b(n).Width = buttonWidth - 2
+                    b(n).Height = buttonWidth - 2
                     b(n).Image = frmCalculator.ImageList2.Images(n)
                     b(n).Visible = True
                     Panel1.Controls.Add(b(n))
                 Case 4
-                    b(n).Left = sticky
-                    b(n).Top = stuck + butto * 1
-                    b(n).Width = butto - 2
-                    b(n).Height = butto - 2
+                    b(n).Left = leftMargin
+                    b(n).Top = topMargin + buttonWidth * 1
+                    b(n).Width = buttonWidth - 2
+                    b(n).Height = buttonWidth - 2
                     b(n).Image = frmCalculator.ImageList2.Images(n)
                     b(n).Visible = True
                     Panel1.Controls.Add(b(n))
                 Case 5
-                    b(n).Left = sticky + butto
-                    b(n).Top = stuck + butto * 1
-                    b(n).Width = butto - 2
-                    b(n).Height = butto - 2
+                    b(n).Left = leftMargin + buttonWidth
+                    b(n).Top = topMargin + buttonWidth * 1
+                    b(n).Width = buttonWidth - 2
+                    b(n).Height = buttonWidth - 2
                     b(n).Image = frmCalculator.ImageList2.Images(n)
                     b(n).Visible = True
                     Panel1.Controls.Add(b(n))
                 Case 6
-                    b(n).Left = sticky + butto * 2
-                    b(n).Top = stuck + butto * 1
-                    b(n).Width = butto - 2
-                    b(n).Height = butto - 2
+                    b(n).Left = leftMargin + buttonWidth * 2
+                    b(n).Top = topMargin + buttonWidth * 1
+                    b(n).Width = buttonWidth - 2
+                    b(n).Height = buttonWidth - 2
                     b(n).Image = frmCalculator.ImageList2.Images(n)
                     b(n).Visible = True
                     Panel1.Controls.Add(b(n))
                 Case 7
-                    b(n).Left = sticky
-                    b(n).Top = stuck
-                    b(n).Width = butto - 2
-                    b(n).Height = butto - 2
+                    b(n).Left = leftMargin
+                    b(n).Top = topMargin
+                    b(n).Width = buttonWidth - 2
+                    b(n).Height = buttonWidth - 2
                     b(n).Image = frmCalculator.ImageList2.Images(n)
                     b(n).Visible = True
                     Panel1.Controls.Add(b(n))
                 Case 8
-                    b(n).Left = sticky + butto
-                    b(n).Top = stuck
-                    b(n).Width = butto - 2
-                    b(n).Height = butto - 2
+                    b(n).Left = leftMargin + buttonWidth
+                    b(n).Top = topMargin
+                    b(n).Width = buttonWidth - 2
+                    b(n).Height = buttonWidth - 2
                     b(n).Image = frmCalculator.ImageList2.Images(n)
                     b(n).Visible = True
                     Panel1.Controls.Add(b(n))
                 Case 9
-                    b(n).Left = sticky + butto * 2
-                    b(n).Top = stuck
-                    b(n).Width = butto - 2
-                    b(n).Height = butto - 2
+                    b(n).Left = leftMargin + buttonWidth * 2
+                    b(n).Top = topMargin
+                    b(n).Width = buttonWidth - 2
+                    b(n).Height = buttonWidth - 2
                     b(n).Image = frmCalculator.ImageList2.Images(n)
                     b(n).Visible = True
                     Panel1.Controls.Add(b(n))
                 Case 10
-                    b(n).Left = sticky + butto
-                    b(n).Top = stuck + butto * 4
-                    b(n).Width = butto - 2
-                    b(n).Height = butto - 2
+                    b(n).Left = leftMargin + buttonWidth
+                    b(n).Top = topMargin + buttonWidth * 4
+                    b(n).Width = buttonWidth - 2
+                    b(n).Height = buttonWidth - 2
                     b(n).Image = frmCalculator.ImageList2.Images(17)
                     b(n).Visible = True
                     Panel1.Controls.Add(b(n))
                 Case 11
-                    b(n).Left = sticky
-                    b(n).Top = stuck + butto * 4
-                    b(n).Width = butto - 2
-                    b(n).Height = butto - 2
+                    b(n).Left = leftMargin
+                    b(n).Top = topMargin + buttonWidth * 4
+                    b(n).Width = buttonWidth - 2
+                    b(n).Height = buttonWidth - 2
                     b(n).Image = frmCalculator.ImageList2.Images(18)
                     b(n).Visible = True
                     Panel1.Controls.Add(b(n))
                 Case 12
-                    b(n).Left = sticky + butto * 1
-                    b(n).Top = stuck + butto * 3
-                    b(n).Width = butto - 2
-                    b(n).Height = butto - 2
+                    b(n).Left = leftMargin + buttonWidth * 1
+                    b(n).Top = topMargin + buttonWidth * 3
+                    b(n).Width = buttonWidth - 2
+                    b(n).Height = buttonWidth - 2
                     b(n).Image = frmCalculator.ImageList2.Images(10)
                     b(n).Visible = True
                     Panel1.Controls.Add(b(n))
                 Case 13
-                    b(n).Left = sticky + butto * 2
-                    b(n).Top = stuck + butto * 3
-                    b(n).Width = butto - 2
-                    b(n).Height = butto - 2
+                    b(n).Left = leftMargin + buttonWidth * 2
+                    b(n).Top = topMargin + buttonWidth * 3
+                    b(n).Width = buttonWidth - 2
+                    b(n).Height = buttonWidth - 2
                     b(n).Image = frmCalculator.ImageList2.Images(25)
                     b(n).Visible = True
                     Panel1.Controls.Add(b(n))
@@ -224,15 +224,15 @@ Public Class FormArc
         Try
             angle = angle / 2
             Dim width As Single
-            Dim b As New Bitmap(204, 204, Imaging.PixelFormat.Format24bppRgb)
-            Dim g As Graphics = Graphics.FromImage(b)
+            Dim bm As New Bitmap(204, 204, Imaging.PixelFormat.Format24bppRgb)
+            Dim g As Graphics = Graphics.FromImage(bm)
             g.Clear(SystemColors.Control)
-            Dim pn As New Pen(Color.Black, 2)
-            Dim pn2 As New Pen(Color.Gray, 3)
-            Dim pn3 As New Pen(Color.Red, 2)
+            Dim blackpen As New Pen(Color.Black, 2)
+            Dim graypen As New Pen(Color.Gray, 3)
+            Dim redpen As New Pen(Color.Red, 2)
 
             Dim Rect As Rectangle = New Rectangle(2, 2, 200, 200)
-            g.DrawEllipse(pn2, Rect)
+            g.DrawEllipse(graypen, Rect)
 
             Dim center As New Point(103, 103)
             width = CSng(Math.Sin(angle / 180 * Math.PI) * 100)
@@ -244,30 +244,30 @@ Public Class FormArc
             p2.Y = p1.Y
 
 
-            Dim l As New Drawing2D.GraphicsPath
-            l.AddLine(center, p1)
-            l.AddLine(p1, p2)
-            l.CloseFigure()
+            Dim gp As New Drawing2D.GraphicsPath
+            gp.AddLine(center, p1)
+            gp.AddLine(p1, p2)
+            gp.CloseFigure()
 
 
-            Dim pi As New Drawing2D.GraphicsPath
+            Dim gp2 As New Drawing2D.GraphicsPath
             ' GDI+ measures angles clockwise from the x axis with y pointing down. So 90 points
             ' straight down, and the arc runs evenly on both sides of it.
-            pi.AddArc(Rect, 90 - angle, angle * 2)
-            pi.AddLine(p1, p2)
-            pi.CloseFigure()
+            gp2.AddArc(Rect, 90 - angle, angle * 2)
+            gp2.AddLine(p1, p2)
+            gp2.CloseFigure()
 
-            g.FillPath(Brushes.Yellow, pi)
-            g.DrawPath(pn, l)
-            g.DrawPath(pn3, pi)
+            g.FillPath(Brushes.Yellow, gp2)
+            g.DrawPath(blackpen, gp)
+            g.DrawPath(redpen, gp2)
             ' The vertical line from the center to the bottom of the circle spans the apothem plus
             ' the height.
             g.DrawLine(Pens.Black, New Point(center.X, center.Y), New Point(center.X, 202))
 
-            g.DrawEllipse(pn3, New Rectangle(center.X - 8, center.Y - 8, 16, 16))
+            g.DrawEllipse(redpen, New Rectangle(center.X - 8, center.Y - 8, 16, 16))
 
-            b.SetResolution(160, 160)
-            PictureBoxArc.Image = b
+            bm.SetResolution(160, 160)
+            PictureBoxArc.Image = bm
 
         Catch ex As Exception
             PictureBoxArc.Image = Nothing
@@ -409,10 +409,10 @@ Public Class FormArc
                 If radius > 0 Then
                     cf = CSng(radius * Math.PI * 2)
                     ' Example: radius 10 and arc 15.708 give cf 62.832 and angle 90.
-                    angle = CSng(arc / cf * 360)
+                    angle = arc / cf * 360
                     width = CSng(2 * (Math.Sin(angle / 2 / 180 * Math.PI) * radius))
                     apothem = CSng(Math.Cos(angle / 2 / 180 * Math.PI) * radius)
-                    height = CSng(radius - apothem)
+                    height = radius - apothem
                     area = CSng(radius * radius * Math.PI / 360 * angle - (width / 2) * apothem)
                     outp.Angle = angle
                     outp.Apothem = apothem
@@ -499,7 +499,7 @@ Public Class FormArc
                         End If
                     End If
                 ElseIf cf > 0 Then
-                    angle = CSng(arc / cf * 360)
+                    angle = arc / cf * 360
                     If arcangle(arc, angle) Then
                         fill()
                         Exit Sub
@@ -515,10 +515,10 @@ Public Class FormArc
                 If angle > 0 Then
                     width = CSng(2 * (Math.Sin(angle / 2 / 180 * Math.PI) * radius))
                     apothem = CSng(Math.Cos(angle / 2 / 180 * Math.PI) * radius)
-                    height = CSng(radius - apothem)
+                    height = radius - apothem
                     cf = CSng(radius * Math.PI * 2)
                     area = CSng(radius * radius * Math.PI / 360 * angle - apothem * width / 2)
-                    arc = CSng(cf * angle / 360)
+                    arc = cf * angle / 360
                     outp.Angle = angle
                     outp.Apothem = apothem
                     outp.Arc = arc
@@ -533,10 +533,10 @@ Public Class FormArc
                     ' The width must not exceed twice the radius, or the square root is taken of a
                     ' negative number.
                     apothem = CSng(Math.Sqrt((radius * radius) - ((width / 2) * (width / 2))))
-                    height = CSng(radius - apothem)
+                    height = radius - apothem
                     angle = CSng(Math.Acos(apothem / radius) * 180 / Math.PI * 2)
                     cf = CSng(radius * Math.PI * 2)
-                    arc = CSng(cf * angle / 360)
+                    arc = cf * angle / 360
                     area = CSng(radius * radius * Math.PI / 360 * angle - apothem * width / 2)
                     outp.Radius = radius
                     outp.Width = width
@@ -549,12 +549,12 @@ Public Class FormArc
                     fill()
                     Exit Sub
                 ElseIf apothem > 0 Then
-                    height = CSng(radius - apothem)
+                    height = radius - apothem
                     width = CSng(Math.Sqrt((radius * radius) - (apothem * apothem)) * 2)
                     ' Acos needs the apothem to be no larger than the radius.
                     angle = CSng(Math.Acos(apothem / radius) * 180 / Math.PI * 2)
                     cf = CSng(radius * Math.PI * 2)
-                    arc = CSng(cf * angle / 360)
+                    arc = cf * angle / 360
                     area = CSng(radius * radius * Math.PI / 360 * angle - apothem * width / 2)
                     outp.Radius = radius
                     outp.Width = width
@@ -569,11 +569,11 @@ Public Class FormArc
                 ElseIf height > 0 Then
                     ' A height above the radius makes the apothem negative and the angle larger
                     ' than 180. For r = 5 and h = 7 the angle is about 227, which fill rejects.
-                    apothem = CSng(radius - height)
+                    apothem = radius - height
                     width = CSng(Math.Sqrt((radius * radius) - (apothem * apothem)) * 2)
                     angle = CSng(Math.Acos(apothem / radius) * 180 / Math.PI * 2)
                     cf = CSng(radius * Math.PI * 2)
-                    arc = CSng(cf * angle / 360)
+                    arc = cf * angle / 360
                     area = CSng(radius * radius * Math.PI / 360 * angle - apothem * width / 2)
                     outp.Radius = radius
                     outp.Width = width
@@ -596,7 +596,7 @@ Public Class FormArc
                     width = CSng(Math.Sqrt((radius * radius) - (apothem * apothem)) * 2)
                     angle = CSng(Math.Acos(apothem / radius) * 180 / Math.PI * 2)
                     cf = CSng(radius * Math.PI * 2)
-                    arc = CSng(cf * angle / 360)
+                    arc = cf * angle / 360
                     area = CSng(radius * radius * Math.PI / 360 * angle - apothem * width / 2)
                     outp.Radius = radius
                     outp.Width = width
@@ -612,10 +612,10 @@ Public Class FormArc
                 ElseIf width > 0 Then
 
                     radius = CSng(Math.Sqrt((apothem * apothem) + ((width / 2) * (width / 2))))
-                    height = CSng(radius - apothem)
+                    height = radius - apothem
                     angle = CSng(Math.Acos(apothem / radius) * 180 / Math.PI * 2)
                     cf = CSng(radius * Math.PI * 2)
-                    arc = CSng(cf * angle / 360)
+                    arc = cf * angle / 360
                     area = CSng(radius * radius * Math.PI / 360 * angle - apothem * width / 2)
 
                     outp.Radius = radius
@@ -632,9 +632,9 @@ Public Class FormArc
                     ' Example: apothem 5 and angle 90 give radius 7.071 and width 10.
                     radius = CSng(apothem / Math.Cos(angle / 2 / 180 * Math.PI))
                     width = CSng(Math.Tan(angle / 2 / 180 * Math.PI) * apothem * 2)
-                    height = CSng(radius - apothem)
+                    height = radius - apothem
                     cf = CSng(radius * Math.PI * 2)
-                    arc = CSng(cf * angle / 360)
+                    arc = cf * angle / 360
                     area = CSng(radius * radius * Math.PI / 360 * angle - apothem * width / 2)
                     outp.Radius = radius
                     outp.Width = width
@@ -650,8 +650,8 @@ Public Class FormArc
                     radius = CSng(cf / Math.PI / 2)
                     angle = CSng(Math.Acos(apothem / radius) * 180 / Math.PI * 2)
                     width = CSng(Math.Tan(angle / 2 / 180 * Math.PI) * apothem)
-                    height = CSng(radius - apothem)
-                    arc = CSng(cf * angle / 360)
+                    height = radius - apothem
+                    arc = cf * angle / 360
                     area = CSng(radius * radius * Math.PI / 360 * angle - apothem * width / 2)
                     outp.Radius = radius
                     outp.Width = width
@@ -670,11 +670,11 @@ Public Class FormArc
                 If height > 0 Then
                     ' Intersecting chords give r = ((w/2)² + h²)/(2h). Example: width 8 and height
                     ' 2 give radius 5, apothem 3 and angle 2·acos(0.6) = 106.26.
-                    radius = CSng((width / 2 * (width / 2) + height * height) / (2 * height))
-                    apothem = CSng(radius - height)
+                    radius = (width / 2 * (width / 2) + height * height) / (2 * height)
+                    apothem = radius - height
                     angle = CSng(Math.Acos(apothem / radius) * 180 / Math.PI * 2)
                     cf = CSng(radius * Math.PI * 2)
-                    arc = CSng((cf / 360) * angle)
+                    arc = (cf / 360) * angle
                     area = CSng(radius * radius * Math.PI / 360 * angle - apothem * width / 2)
                     outp.Radius = radius
                     outp.Width = width
@@ -690,9 +690,9 @@ Public Class FormArc
                     ' Example: width 10 and angle 60 give radius 10 and apothem 8.660.
                     radius = CSng(width / 2 / Math.Sin(angle / 2 / 180 * Math.PI))
                     apothem = CSng(Math.Cos(angle / 2 / 180 * Math.PI) * radius)
-                    height = CSng(radius - apothem)
+                    height = radius - apothem
                     cf = CSng(radius * Math.PI * 2)
-                    arc = CSng((cf / 360) * angle)
+                    arc = (cf / 360) * angle
                     area = CSng(radius * radius * Math.PI / 360 * angle - apothem * width / 2)
                     outp.Radius = radius
                     outp.Width = width
@@ -707,9 +707,9 @@ Public Class FormArc
                 ElseIf cf > 0 Then
                     radius = CSng(cf / Math.PI / 2)
                     apothem = CSng(Math.Sqrt((radius * radius) - ((width / 2) * (width / 2))))
-                    height = CSng(radius - apothem)
+                    height = radius - apothem
                     angle = CSng(Math.Acos(apothem / radius) * 180 / Math.PI)
-                    arc = CSng(cf * angle)
+                    arc = cf * angle
                     area = CSng(radius * radius * Math.PI / 360 * angle - apothem * width / 2)
                     outp.Radius = radius
                     outp.Width = width
@@ -739,7 +739,7 @@ Public Class FormArc
                     apothem = radius - height
                     width = CSng(Math.Sqrt((radius * radius) - (apothem * apothem)) * 2)
                     angle = CSng(Math.Acos(apothem / radius) * 180 / Math.PI)
-                    arc = CSng(cf * angle)
+                    arc = cf * angle
                     area = CSng(radius * radius * Math.PI / 360 * angle - apothem * width / 2)
                     outp.Radius = radius
                     outp.Width = width
@@ -759,8 +759,8 @@ Public Class FormArc
                     radius = CSng(cf / Math.PI / 2)
                     width = CSng(2 * (Math.Sin(angle / 2 / 180 * Math.PI) * radius))
                     apothem = CSng(Math.Cos(angle / 2 / 180 * Math.PI) * radius)
-                    height = CSng(radius - apothem)
-                    arc = CSng(cf / 360 * angle)
+                    height = radius - apothem
+                    arc = cf / 360 * angle
                     area = CSng(radius * radius * Math.PI / 360 * angle - apothem * width / 2)
                     outp.Radius = radius
                     outp.Width = width
@@ -867,12 +867,12 @@ Public Class FormArc
     Function arcwidth(ByVal arc As Single, ByVal width As Single) As Boolean
         Dim angle As Single
         Dim cf As Single
-        Dim apothem As Single = 0
+        Dim halfchord As Single = 0
         Dim rad As Single
 
         Dim value As Single = 0
         Dim sign As Single = 0
-        Dim step1 As Single = width / 2
+        Dim halfwidth As Single = width / 2
         ' The first radius tested is arc/4, because the loop doubles before it tests.
         Dim radius As Single = arc / 8
         Dim q As Single = 0
@@ -881,16 +881,16 @@ Public Class FormArc
         angle = arc / q * 360
         Dim previous As Single = radius
         For n As Integer = 1 To 100
-            radius = CSng(radius * 2)
+            radius = radius * 2
             cf = CSng(radius * 2 * Math.PI)
             angle = arc / cf * 360
-            angle = CSng(angle / 2)
-            angle = CSng(90 - angle)
+            angle = angle / 2
+            angle = 90 - angle
 
-            ' The value kept in apothem here is radius·cos(90° − θ/2), which is half the chord for
-            ' this trial radius. So value is half the target width minus half the trial chord.
-            apothem = CSng(Math.Cos(angle / 180 * Math.PI) * radius)
-            value = CSng(step1 - apothem)
+            ' halfchord is radius·cos(90° − θ/2), half the chord for this trial radius, so value is
+            ' half the target width minus half the trial chord.
+            halfchord = CSng(Math.Cos(angle / 180 * Math.PI) * radius)
+            value = halfwidth - halfchord
 
             ' The 0.0001 tolerance is absolute. Singles near 10000 are spaced about 0.001 apart,
             ' so inputs that large may not meet it, and the search ends with False.
@@ -902,18 +902,18 @@ Public Class FormArc
                 Dim angle1 As Single = CSng(Math.Abs(angle * 2 - 180))
                 outp.Angle = CSng(Math.Abs(angle * 2 - 180))
                 outp.Width = width
-                Dim apot As Single = CSng(Math.Sqrt((rad * rad) - (step1 * step1)))
+                Dim apot As Single = CSng(Math.Sqrt((rad * rad) - (halfwidth * halfwidth)))
                 If Math.Abs(apot) <= 0.00001 Then
                     apot = radius
                 End If
-                Dim height1 As Single = CSng(rad - apot)
+                Dim height1 As Single = rad - apot
                 outp.Height = height1
                 outp.Radius = rad
                 outp.Apothem = apot
                 outp.Arc = arc
                 ' This is the sector area minus the triangle from the center to the chord ends.
                 ' For r = 10 and θ = 90 it is 78.540 − 7.071·7.071 = 28.540.
-                outp.Area = CSng(radius * radius * Math.PI / 360 * angle1 - (step1 * apot))
+                outp.Area = CSng(radius * radius * Math.PI / 360 * angle1 - (halfwidth * apot))
                 Return True
             End If
             ' A negative residual means the trial chord is already wider than the target, so the
@@ -927,12 +927,12 @@ Public Class FormArc
         For n As Integer = 1 To 300
             cf = CSng(radius * 2 * Math.PI)
             angle = arc / cf * 360
-            angle = CSng(angle / 2)
-            angle = CSng(90 - angle)
+            angle = angle / 2
+            angle = 90 - angle
 
-            apothem = CSng(Math.Cos(angle / 180 * Math.PI) * radius)
+            halfchord = CSng(Math.Cos(angle / 180 * Math.PI) * radius)
 
-            value = CSng(step1 - apothem)
+            value = halfwidth - halfchord
 
             If Math.Abs(value) < 0.0001 Then
                 rad = radius
@@ -940,16 +940,16 @@ Public Class FormArc
                 Dim angle1 As Single = CSng(Math.Abs(angle * 2 - 180))
                 outp.Angle = CSng(Math.Abs(angle * 2 - 180))
                 outp.Width = width
-                Dim apot As Single = CSng(Math.Sqrt((rad * rad) - (step1 * step1)))
+                Dim apot As Single = CSng(Math.Sqrt((rad * rad) - (halfwidth * halfwidth)))
                 If Math.Abs(apot) <= 0.00001 Then
                     apot = radius
                 End If
-                Dim height1 As Single = CSng(rad - apot)
+                Dim height1 As Single = rad - apot
                 outp.Height = height1
                 outp.Radius = rad
                 outp.Apothem = apot
                 outp.Arc = arc
-                outp.Area = CSng(radius * radius * Math.PI / 360 * angle1 - (step1 * apot))
+                outp.Area = CSng(radius * radius * Math.PI / 360 * angle1 - (halfwidth * apot))
                 Return True
             End If
 
@@ -986,16 +986,16 @@ Public Class FormArc
         angle = arc / q * 360
         Dim previous As Single = radius
         For n As Integer = 1 To 100
-            radius = CSng(radius * 2)
+            radius = radius * 2
             cf = CSng(radius * 2 * Math.PI)
             angle = arc / cf * 360
-            angle = CSng(angle / 2)
-            angle = CSng(90 - angle)
+            angle = angle / 2
+            angle = 90 - angle
 
             apothem = CSng(Math.Sin(angle / 180 * Math.PI) * radius)
             ' Here apothem is radius·sin(90° − θ/2), the real apothem for this trial radius. The
             ' residual is zero when radius − height equals it.
-            value = CSng(radius - height - apothem)
+            value = radius - height - apothem
             If Math.Abs(value) < 0.0001 Then
                 rad = radius
                 outp.Circumference = CSng(rad * Math.PI * 2)
@@ -1025,11 +1025,11 @@ Public Class FormArc
         For n As Integer = 1 To 300
             cf = CSng(radius * 2 * Math.PI)
             angle = arc / cf * 360
-            angle = CSng(angle / 2)
-            angle = CSng(90 - angle)
+            angle = angle / 2
+            angle = 90 - angle
 
             apothem = CSng(Math.Sin(angle / 180 * Math.PI) * radius)
-            value = CSng(radius - height - apothem)
+            value = radius - height - apothem
             If Math.Abs(value) < 0.0001 Then
                 rad = radius
                 outp.Circumference = CSng(rad * Math.PI * 2)
@@ -1079,15 +1079,15 @@ Public Class FormArc
         Dim previous As Single = radius
 
         For n As Integer = 1 To 100
-            radius = CSng(radius * 2)
+            radius = radius * 2
             cf = CSng(radius * 2 * Math.PI)
             angl = arc / cf * 360
-            angl = CSng(angl / 2)
-            angl = CSng(90 - angl)
+            angl = angl / 2
+            angl = 90 - angl
 
             ap1 = CSng(Math.Sin(angl / 180 * Math.PI) * radius)
             ' The residual is the given apothem minus radius·cos(θ/2) for the trial radius.
-            value = CSng(ap - ap1)
+            value = ap - ap1
             If Math.Abs(value) < 0.0001 Then
                 rad = radius
                 outp.Circumference = CSng(rad * Math.PI * 2)
@@ -1116,11 +1116,11 @@ Public Class FormArc
         For n As Integer = 1 To 300
             cf = CSng(radius * 2 * Math.PI)
             angl = arc / cf * 360
-            angl = CSng(angl / 2)
-            angl = CSng(90 - angl)
+            angl = angl / 2
+            angl = 90 - angl
 
             ap1 = CSng(Math.Sin(angl / 180 * Math.PI) * radius)
-            value = CSng(ap - ap1)
+            value = ap - ap1
             If Math.Abs(value) < 0.0001 Then
                 rad = radius
                 outp.Circumference = CSng(rad * Math.PI * 2)
@@ -1162,9 +1162,9 @@ Public Class FormArc
         Dim radius As Single = 0.001
         Dim increment As Single = 0.001
         For n As Integer = 1 To 100
-            radius = CSng(radius * 2)
+            radius = radius * 2
             apothem = CSng(Math.Cos(angle / 2 / 180 * Math.PI) * radius)
-            value0 = CSng(apothem + height)
+            value0 = apothem + height
             ' value1 equals height − radius·(1 − cos(θ/2)) and falls as the radius grows. The
             ' first negative value brackets the root between this radius and increment.
             value1 = value0 - radius
@@ -1174,8 +1174,8 @@ Public Class FormArc
                 If Math.Abs(rad1) > 0.1 Then
                     Return False
                 Else
-                    radius = CSng(radius - rad1)
-                    apothem = CSng(radius - height)
+                    radius = radius - rad1
+                    apothem = radius - height
 
                     outp.Radius = radius
                     outp.Angle = angle
@@ -1185,9 +1185,9 @@ Public Class FormArc
                     outp.Area = CSng(radius * radius * Math.PI / 360 * angle - wth * apothem)
                     Dim cir As Single = CSng(radius * Math.PI * 2)
                     outp.Circumference = cir
-                    outp.Height = CSng(height)
-                    outp.Radius = CSng(radius)
-                    outp.Arc = CSng((cir / 360) * angle)
+                    outp.Height = height
+                    outp.Radius = radius
+                    outp.Arc = (cir / 360) * angle
                     outp.Width = wth * 2
                     Return True
                 End If
@@ -1200,21 +1200,21 @@ Public Class FormArc
         Dim inc As Single = increment / 2
         ' increment is the last radius with a non-negative residual, and the current radius is
         ' twice it. The bisection therefore starts at the midpoint, 1.5·increment.
-        radius = CSng(increment + inc)
+        radius = increment + inc
 
         For n As Integer = 1 To 300
             apothem = CSng(Math.Cos(angle / 2 / 180 * Math.PI) * radius)
-            value0 = CSng(apothem + height)
+            value0 = apothem + height
             value1 = value0 - radius
 
             ' The radius moves by inc before the convergence test below. That test therefore uses
             ' the residual of the radius before the move.
             If value1 < 0 Then
                 inc = inc / 2
-                radius = CSng(radius - inc)
+                radius = radius - inc
             Else
                 inc = inc / 2
-                radius = CSng(radius + inc)
+                radius = radius + inc
             End If
 
             If Math.Abs(value1) < 0.0001 Then
@@ -1225,8 +1225,8 @@ Public Class FormArc
                 If Math.Abs(rad1) > 0.1 Then
                     Return False
                 Else
-                    radius = CSng(radius - rad1)
-                    apothem = CSng(radius - height)
+                    radius = radius - rad1
+                    apothem = radius - height
 
                     outp.Radius = radius
                     outp.Angle = angle
@@ -1235,9 +1235,9 @@ Public Class FormArc
                     outp.Area = CSng(radius * radius * Math.PI / 360 * angle - wth * apothem)
                     Dim cir As Single = CSng(radius * Math.PI * 2)
                     outp.Circumference = cir
-                    outp.Height = CSng(height)
-                    outp.Radius = CSng(radius)
-                    outp.Arc = CSng((cir / 360) * angle)
+                    outp.Height = height
+                    outp.Radius = radius
+                    outp.Arc = (cir / 360) * angle
                     outp.Width = wth * 2
                     Return True
                 End If
@@ -1257,13 +1257,13 @@ Public Class FormArc
         Dim area As Single
 
         Try
-            Dim cf As Single = CSng((arc / angle) * 360)
+            Dim cf As Single = (arc / angle) * 360
             radius = CSng(cf / Math.PI / 2)
             ' width holds half the chord until it is doubled for outp.Width. That is why the area
             ' subtracts apothem·width without halving.
             width = CSng(Math.Sin(angle / 2 / 180 * Math.PI) * radius)
             apothem = CSng(Math.Cos(angle / 2 / 180 * Math.PI) * radius)
-            height = CSng(radius - apothem)
+            height = radius - apothem
             area = CSng((radius * radius * Math.PI * angle / 360) - (apothem * width))
             outp.Angle = angle
             outp.Apothem = apothem
@@ -1317,32 +1317,32 @@ Public Class FormArc
     Private Sub ButtonNr_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNr.MouseDown
 
         Try
-            Dim out As Integer = Array.IndexOf(b, sender)
-            b(out).BorderStyle = BorderStyle.FixedSingle
+            Dim num As Integer = Array.IndexOf(b, sender)
+            b(num).BorderStyle = BorderStyle.FixedSingle
 
             ' Lets the pressed border paint before the edit runs and the border is removed again.
             Application.DoEvents()
 
-            If out = 10 Then
+            If num = 10 Then
                 tb.Text = ""
-            ElseIf out = 11 Then
+            ElseIf num = 11 Then
                 If tb.Text <> "" Then
                     tb.Text = tb.Text.Substring(0, tb.Text.Length - 1)
                 End If
-            ElseIf out = 12 Then
+            ElseIf num = 12 Then
                 If tb.Text.IndexOf(decsep) = -1 Then
                     tb.Text = tb.Text & decsep
                 End If
-            ElseIf out = 13 Then
+            ElseIf num = 13 Then
                 If tb.Text = "" Then
                     tb.Text = "-"
                 End If
             Else
-                tb.Text = tb.Text & CStr(out)
+                tb.Text = tb.Text & CStr(num)
             End If
             tb.SelectionStart = tb.TextLength
             tb.Focus()
-            b(out).BorderStyle = BorderStyle.None
+            b(num).BorderStyle = BorderStyle.None
         Catch ex As Exception
             Beep()
         End Try
@@ -1405,7 +1405,7 @@ Public Class FormArc
         End If
     End Sub
 
-    Private Sub UndoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem2.Click
+    Private Sub UndoToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem2.Click
         Try
             If tb.CanUndo Then tb.Undo()
         Catch ex As Exception
@@ -1427,7 +1427,7 @@ Public Class FormArc
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub CopyToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem2.Click
+    Private Sub CopyToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem2.Click
         Try
             If tb.SelectedText <> "" Then ' Check to see if any text is selected in the Text Box.
                 Dim selection As String = tb.SelectedText ' Store the selected text into a string variable.
@@ -1436,7 +1436,7 @@ Public Class FormArc
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub PasteToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem2.Click
+    Private Sub PasteToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem2.Click
         Try
             ' Only numeric text is inserted, at the caret. A current selection stays rather than
             ' being replaced. Pasted text skips the KeyPress filter.
