@@ -38,7 +38,7 @@ Partial Public Class Form1
 
                     ' 16 is the add code, so a cleared calculator behaves as if add had just been
                     ' pressed.
-                    lastoperation = 10 + 6
+                    lastoperation = 16
                     TextBoxAmount.Focus()
                 Case 11 'backspace
                     If TextBoxAmount.Text.Length > 0 Then
@@ -54,23 +54,23 @@ Partial Public Class Form1
                 Case 12
                     calcmode = "percent"
                     minicalc()
-                    lastoperation = 10 + 2
+                    lastoperation = 12
                 Case 13
                     calcmode = "multiply"
                     minicalc()
-                    lastoperation = 10 + 3
+                    lastoperation = 13
                 Case 14
                     calcmode = "divide"
                     minicalc()
-                    lastoperation = 10 + 4
+                    lastoperation = 14
                 Case 15
                     calcmode = "deduct"
                     minicalc()
-                    lastoperation = 10 + 5
+                    lastoperation = 15
                 Case 16
                     calcmode = "add"
                     minicalc()
-                    lastoperation = 10 + 6
+                    lastoperation = 16
                 Case 17 'enter
                     minicalc()
 
@@ -285,7 +285,7 @@ Partial Public Class Form1
                         action(v)
                     ' Delete maps to code 19, which clears the entry rather than the whole
                     ' calculation.
-                    Case Keys.Delete : v = 10 + 9
+                    Case Keys.Delete : v = 19
                         action(v)
                     Case Keys.Enter : v = 17
                         action(v)
@@ -330,7 +330,7 @@ Partial Public Class Form1
                 entrymode = True
                 calcmode = "add"
                 ButtonRollback.Enabled = False
-                lastoperation = 10 + 6
+                lastoperation = 16
             End If
         End If
         TextBoxAmount.Focus()
@@ -527,11 +527,11 @@ Partial Public Class Form1
     Function calc(ByVal meth As String) As Boolean
         Dim dueadd As Integer
         Dim result As Single
-        Dim targetvalue As Single
         Dim periodic_payment As Single
+        Dim future_value As Single
         Dim present_value As Single
         Dim periodic_rate As Single
-        Dim future_value As Single
+        Dim number_of_periods As Single
         Dim periods_per_annum As Integer
         ' Compounding indexes map 0 to monthly, 1 to quarterly, 2 to annual and 3 to daily. Any
         ' other index, or a day-count index outside 0 to 2, leaves periods_per_annum at 0, and the
@@ -577,49 +577,46 @@ Partial Public Class Form1
                 present_value = CSng(Me.Field1.Text)
             End If
             If Me.Field2.Text = "" Then
-                periodic_payment = 0.0
+                future_value = 0.0
             Else
                 ' Field2 is sent as the FV argument, and the financial functions give money paid and
                 ' money received opposite signs. When a present value is given, this amount is negated
                 ' to stand on the other side, e.g. PV 1000 with 500 entered passes -500.
                 If present_value = 0 Then
-                    periodic_payment = CSng(Me.Field2.Text)
+                    future_value = CSng(Me.Field2.Text)
                 Else
-                    periodic_payment = -Me.Field2.Text
+                    future_value = -Me.Field2.Text
                 End If
 
             End If
             If Me.Field3.Text = "" Then
-                future_value = 0.0
+                number_of_periods = 0.0
             Else
-                future_value = CSng(Me.Field3.Text)
+                number_of_periods = CSng(Me.Field3.Text)
             End If
 
             If Me.Field4.Text = "" Then
-                targetvalue = 0.0
+                periodic_payment = 0.0
             Else
                 ' Field4 is sent as the Pmt argument. It keeps its sign only when both the Field2
-                ' value and the present value are zero. This test reads periodic_payment after its
+                ' value and the present value are zero. This test reads future_value after its
                 ' negation above, so Field2 must be parsed first.
-                If periodic_payment = 0.0 And present_value = 0.0 Then
-                    targetvalue = CSng(Me.Field4.Text)
+                If future_value = 0.0 And present_value = 0.0 Then
+                    periodic_payment = CSng(Me.Field4.Text)
                 Else
-                    targetvalue = -Me.Field4.Text
+                    periodic_payment = -Me.Field4.Text
 
                 End If
 
             End If
 
 
-        ' The variable names do not match the arguments they feed below. future_value (Field3) is
-        ' used as the period count, targetvalue (Field4) as the payment, and periodic_payment
-        ' (Field2) as the future value.
             Select Case meth
                 Case "irr"
 
-                    ' future_value holds the period count here, and it must be whole, e.g. 36 passes
-                    ' but 36.5 stops with the message.
-                    If future_value - Int(future_value) <> 0 Then
+                    ' The period count must be whole, e.g. 36 passes but 36.5 stops with the
+                    ' message.
+                    If number_of_periods - Int(number_of_periods) <> 0 Then
 
                         MsgBox("Fractions of periods are not permitted.", MsgBoxStyle.Exclamation)
 
@@ -631,7 +628,7 @@ Partial Public Class Form1
                     ' Rate returns a per-period rate, so multiplying by periods_per_annum gives an
                     ' annual rate, e.g. 0.01 monthly times 12 gives 0.12, which the Percent format
                     ' shows as 12.00%.
-                    result = Rate([NPer]:=future_value, [Pmt]:=targetvalue, [PV]:=present_value, [FV]:=periodic_payment, [Due]:=dueadd) * periods_per_annum
+                    result = Rate([NPer]:=number_of_periods, [Pmt]:=periodic_payment, [PV]:=present_value, [FV]:=future_value, [Due]:=dueadd) * periods_per_annum
 
                     ' Annual rates above 3, which Percent shows as 300.00%, are reported as suspect
                     ' input rather than as a result.
@@ -641,14 +638,14 @@ Partial Public Class Form1
                         Me.TextBoxResult.Text = "Rate = " & Format(result, "Percent") & " per annum"
                     End If
                 Case "pv"
-                    result = -PV([Rate]:=periodic_rate, [NPer]:=future_value, [Pmt]:=targetvalue, [FV]:=periodic_payment, [Due]:=dueadd)
+                    result = -PV([Rate]:=periodic_rate, [NPer]:=number_of_periods, [Pmt]:=periodic_payment, [FV]:=future_value, [Due]:=dueadd)
                     Me.TextBoxResult.Text = "Present value = " & Format(result, "Currency")
                 Case "fv"
-                    result = -FV([Rate]:=periodic_rate, [NPer]:=future_value, [Pmt]:=targetvalue, [PV]:=present_value, [Due]:=dueadd)
+                    result = -FV([Rate]:=periodic_rate, [NPer]:=number_of_periods, [Pmt]:=periodic_payment, [PV]:=present_value, [Due]:=dueadd)
                     Me.TextBoxResult.Text = "Future value = " & Format(result, "Currency")
                 Case "periods"
                     Application.DoEvents()
-                    result = NPer([Rate]:=periodic_rate, [Pmt]:=targetvalue, [PV]:=present_value, [FV]:=periodic_payment, [Due]:=dueadd)
+                    result = NPer([Rate]:=periodic_rate, [Pmt]:=periodic_payment, [PV]:=present_value, [FV]:=future_value, [Due]:=dueadd)
                     ' A negative count is not a usable number of periods, so it is reported as an
                     ' input problem.
                     If result < 0 Then
@@ -658,7 +655,7 @@ Partial Public Class Form1
                         Me.TextBoxResult.Text = "Periods = " & Format(result, "Standard") & " " & LCase(periods_str)
                     End If
                 Case "pmt"
-                    result = -Pmt([Rate]:=periodic_rate, [NPer]:=future_value, [PV]:=present_value, [FV]:=periodic_payment, [Due]:=dueadd)
+                    result = -Pmt([Rate]:=periodic_rate, [NPer]:=number_of_periods, [PV]:=present_value, [FV]:=future_value, [Due]:=dueadd)
 
                     ' periods_str must hold at least one character. Its last character is dropped to
                     ' turn the plural label into a singular one, e.g. "Months" gives "Month".

@@ -21,59 +21,57 @@ Partial Public Class Form1
         Button2.Enabled = False
         Button3.Enabled = False
         Button4.Enabled = False
-        Dim mychars As Integer
-        Dim i As Integer
+        Dim mask As Integer
         ' Each non-blank field sets one bit: Field0=1, Field1=2, Field2=4, Field3=8, Field4=16, so
-        ' mychars runs from 0 to 31.
-        If Field0.Text.Trim <> "" Then mychars = 1
-        If Field1.Text.Trim <> "" Then mychars = mychars + 2
-        If Field2.Text.Trim <> "" Then mychars = mychars + 4
-        If Field3.Text.Trim <> "" Then mychars = mychars + 8
-        If Field4.Text.Trim <> "" Then mychars = mychars + 16
+        ' mask runs from 0 to 31.
+        If Field0.Text.Trim <> "" Then mask = 1
+        If Field1.Text.Trim <> "" Then mask = mask + 2
+        If Field2.Text.Trim <> "" Then mask = mask + 4
+        If Field3.Text.Trim <> "" Then mask = mask + 8
+        If Field4.Text.Trim <> "" Then mask = mask + 16
 
-        ' Cases are offsets from 7. The filled sets are: 5+7→19 (Field0,1,4), 6→13 (Field0,2,3),
-        ' 0→7 (Field0,1,2), 13-9→11 (Field0,1,3), 14→21 (Field0,2,4), 5+14→26 (Field1,3,4),
-        ' 7+14→28 (Field2,3,4), 4+14→25 (Field0,3,4), 23→30 (Field1-4), 7→14 (Field1,2,3), 8-0→15
-        ' (Field0-3).
-        Select Case mychars - 7
+        ' The filled sets are: 19 (Field0,1,4), 13 (Field0,2,3), 7 (Field0,1,2), 11 (Field0,1,3),
+        ' 21 (Field0,2,4), 26 (Field1,3,4), 28 (Field2,3,4), 25 (Field0,3,4), 30 (Field1-4),
+        ' 14 (Field1,2,3), 15 (Field0-3).
+        Select Case mask
 
-            Case 5 + 7
+            Case 19
                 Button3.Enabled = True
 
 
-            Case 6
+            Case 13
                 Button4.Enabled = True
                 Button1.Enabled = True
-
-            Case 0
-                Button3.Enabled = True
-
-            Case 13 - 9
-                Button4.Enabled = True
-                Button2.Enabled = True
-
-
-            Case 14
-                Button3.Enabled = True
-
-            Case 5 + 14
-                Button0.Enabled = True
-
-
-            Case 7 + 14
-                Button0.Enabled = True
-
-            Case 4 + 14
-                Button1.Enabled = True
-                Button2.Enabled = True
-
-            Case 23
-                Button0.Enabled = True
 
             Case 7
+                Button3.Enabled = True
+
+            Case 11
+                Button4.Enabled = True
+                Button2.Enabled = True
+
+
+            Case 21
+                Button3.Enabled = True
+
+            Case 26
                 Button0.Enabled = True
 
-            Case 8 - 0
+
+            Case 28
+                Button0.Enabled = True
+
+            Case 25
+                Button1.Enabled = True
+                Button2.Enabled = True
+
+            Case 30
+                Button0.Enabled = True
+
+            Case 14
+                Button0.Enabled = True
+
+            Case 15
                 Button4.Enabled = True
         End Select
 
@@ -251,7 +249,6 @@ Partial Public Class Form1
     End Sub
 
     Public Sub refreshdata()
-        Dim xx As String
         Dim i As Integer
 
         Try
@@ -262,11 +259,9 @@ Partial Public Class Form1
 
                 data2(i).Text = ""
 
-                xx = data_array(i + VScrollBar1.Value, 1)
-                data1(i).Text = xx
+                data1(i).Text = data_array(i + VScrollBar1.Value, 1)
 
-                xx = data_array(i + VScrollBar1.Value, 0)
-                data2(i).Text = xx
+                data2(i).Text = data_array(i + VScrollBar1.Value, 0)
 
             Next
             suspendchanges = False
@@ -538,8 +533,7 @@ Partial Public Class Form1
     Private Function PVCalc(ByVal intvar As Single, ByVal termsvar As Single) As Single
 
         Dim pvvar As Single
-        Dim sum As Single
-        Dim txxx As Single
+        Dim result As Single
         Dim cflow_error As String
 
         'Create Cashflow table
@@ -554,15 +548,12 @@ Partial Public Class Form1
         For i = 0 To maxrow Step 1
 
             If cflowarray(i, 0) <> 0 Then
-                txxx = PV(intvar, cflowarray(i, 0), cflowarray(i, 1), 0, DueDate.BegOfPeriod)
-                txxx = txxx / (1 + intvar) ^ cflowarray(i, 2)
-                pvvar = pvvar + txxx
+                result = PV(intvar, cflowarray(i, 0), cflowarray(i, 1), 0, DueDate.BegOfPeriod)
+                result = result / (1 + intvar) ^ cflowarray(i, 2)
+                pvvar = pvvar + result
             End If
         Next
-
-        sum = pvvar
-
-        Return sum
+        Return pvvar
 
 
     End Function
@@ -595,7 +586,6 @@ Partial Public Class Form1
     Private Function FVCalc(ByVal intvar As Single, ByVal termsvar As Integer) As Single
 
         Dim fvvar As Single
-        Dim sum As Single
         Dim result As Single
         Dim cflow_error As String
 
@@ -617,10 +607,7 @@ Partial Public Class Form1
             End If
 
         Next
-
-        sum = fvvar
-
-        Return sum
+        Return fvvar
 
     End Function
 
@@ -714,16 +701,16 @@ Partial Public Class Form1
 
 
     Private Sub TextBoxData1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxData1.TextChanged
-        Dim xxx As Integer
+        Dim i As Integer
 
         If suspendchanges = True Then Exit Sub
 
-        xxx = Array.IndexOf(data1, sender)
-        If xxx >= 0 Then
+        i = Array.IndexOf(data1, sender)
+        If i >= 0 Then
 
-            data_array(xxx + VScrollBar1.Value, 1) = data1(xxx).Text
+            data_array(i + VScrollBar1.Value, 1) = data1(i).Text
             ' maxrow only grows here; clearing a cell does not lower it.
-            maxrow = Math.Max(maxrow, xxx + VScrollBar1.Value)
+            maxrow = Math.Max(maxrow, i + VScrollBar1.Value)
         End If
     End Sub
 

@@ -4,9 +4,8 @@ Partial Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         KeyPreview = True
-        Dim b43, white As Color
-        white = Color.FromArgb(255, 112, 112, 112)
-        b43 = Color.FromArgb(255, 77, 77, 77)
+        Dim keyColor As Color
+        keyColor = Color.FromArgb(255, 77, 77, 77)
         Dim buttonWidth As Integer = 46
         Dim topMargin, leftMargin As Integer
         leftMargin = 6
@@ -22,7 +21,7 @@ Partial Public Class Form1
             b(i).SizeMode = PictureBoxSizeMode.Normal
 
             '---------------change colour
-            b(i).BackColor = b43
+            b(i).BackColor = keyColor
 
             '-----------place various buttons-------------
             Select Case i
@@ -246,8 +245,8 @@ Partial Public Class Form1
             End Select
 
             'in this way multiple buttons can be serviced by one routine
-            AddHandler b(i).MouseUp, AddressOf Button1_Mouseup
-            AddHandler b(i).MouseDown, AddressOf Button1_MouseDown
+            AddHandler b(i).MouseUp, AddressOf Key_MouseUp
+            AddHandler b(i).MouseDown, AddressOf Key_MouseDown
         Next
         ' Six 46-pixel columns plus both margins, less the trailing 2-pixel gap, give 276 + 12 - 2
         ' = 286. The height works the same way over five rows: 230 + 12 - 2 = 240.
@@ -306,7 +305,7 @@ Partial Public Class Form1
 
     'each button can have its own code or
     'one code can service multiple buttons
-    Private Sub Button1_Mouseup(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Key_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         ' The sender must be one of the boxes in b. Array.IndexOf returns -1 for any other
         ' control, and b(-1) would throw.
         Dim num = Array.IndexOf(b, sender)
@@ -355,7 +354,7 @@ Partial Public Class Form1
     End Sub
 
     'frame the button face with a black box line while the mouse button is pressed
-    Private Sub Button1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Key_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
         Dim num = Array.IndexOf(b, sender)
         b(num).BorderStyle = BorderStyle.FixedSingle

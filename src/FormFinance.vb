@@ -277,23 +277,23 @@ Public Partial Class FormFinance
     ''' Builds a bitmask of the filled fields: rate = 1, PV = 2, FV = 4, periods = 8, PMT = 16.
     ''' </summary>
     Private Sub enable()
-        Dim a As Integer
+        Dim mask As Integer
         Button0.Enabled = False
         Button1.Enabled = False
         Button2.Enabled = False
         Button3.Enabled = False
         Button4.Enabled = False
 
-        If Field0.Text.Trim <> "" Then a = 1
-        If Field1.Text.Trim <> "" Then a = a + 2
-        If Field2.Text.Trim <> "" Then a = a + 4
-        If Field3.Text.Trim <> "" Then a = a + 8
-        If Field4.Text.Trim <> "" Then a = a + 16
+        If Field0.Text.Trim <> "" Then mask = 1
+        If Field1.Text.Trim <> "" Then mask = mask + 2
+        If Field2.Text.Trim <> "" Then mask = mask + 4
+        If Field3.Text.Trim <> "" Then mask = mask + 8
+        If Field4.Text.Trim <> "" Then mask = mask + 16
 
         ' For example, 19 = rate + PV + PMT enables Calc Periods, and 25 = rate + periods + PMT
         ' enables PV and FV. Any combination not listed, including all five filled, leaves every
         ' button disabled.
-        Select Case a
+        Select Case mask
             Case 19 : Button3.Enabled = True
             Case 13 : Button4.Enabled = True
                 Button1.Enabled = True
