@@ -17,48 +17,38 @@ Partial Public Class Form1
         Dim result As Single
         Dim adjacent As Single
 
-        Dim c1 As Single
+        Dim radians As Single
 
         ' Selection is checked before the text, because every later branch reads SelectedIndex. -1
         ' means nothing is chosen.
         If TrigListBox1.SelectedIndex = -1 Or TrigListBox2.SelectedIndex = -1 Then
-            Dim check1 As String
-            check1 = "You must select two parameters."
-            MessageBox.Show(check1, "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show("You must select two parameters.", "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Function
         End If
 
         'If first trig parameter is empty or non-numeric
         If Not IsNumeric(TrigTextBox1.Text) And Not IsNumeric(TrigTextBox2.Text) Then
-            Dim check1 As String
-            check1 = "You must enter the values of two parameters."
-            MessageBox.Show(check1, "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show("You must enter the values of two parameters.", "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Function
         End If
 
         ' Equal indices are rejected here. Past this point the outer and inner Else branches can
         ' only be hit by an index above 3.
         If TrigListBox1.SelectedIndex = TrigListBox2.SelectedIndex Then
-            Dim check1 As String
-            check1 = "You must select two different parameters."
-            MessageBox.Show(check1, "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show("You must select two different parameters.", "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Function
         End If
 
         ' Each box is checked for empty text on its own, and focus moves to the empty box so the
         ' user can type straight away.
         If TrigTextBox1.Text = "" Then
-            Dim check1 As String
-            check1 = "You must specify two values."
-            MessageBox.Show(check1, "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show("You must specify two values.", "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             TrigTextBox1.Focus()
             Exit Function
         End If
 
         If TrigTextBox2.Text = "" Then
-            Dim check1 As String
-            check1 = "You must specify two values."
-            MessageBox.Show(check1, "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show("You must specify two values.", "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             TrigTextBox2.Focus()
             Exit Function
         End If
@@ -78,28 +68,28 @@ Partial Public Class Form1
             ' result.
             If TrigListBox1.SelectedIndex = 0 Then
 
-                'angle and opp
+                'angle and hyp
                 If TrigListBox2.SelectedIndex = 1 Then
-                    'find hyp
+                    'find adj
                     If b = 2 Then
                         angle = CType(TrigTextBox1.Text, Single)
-                        opposite = CType(TrigTextBox2.Text, Single)
+                        hypotenuse = CType(TrigTextBox2.Text, Single)
                         ' Converts degrees to radians. For example, 30 gives 30 / 180 * 3.14159 =
                         ' 0.5236.
-                        c1 = angle / 180 * Math.PI
+                        radians = angle / 180 * Math.PI
                         ' Math functions return Double, and assigning to the Single result narrows
                         ' it implicitly.
-                        result = Math.Cos(c1) * opposite
+                        result = Math.Cos(radians) * hypotenuse
 
                         sub1 = "radians = angle / 180 * Math.PI"
                         sub2 = "result = Math.Cos(radians) * hypotenuse"
 
-                        'find adj
+                        'find opp
                     ElseIf b = 3 Then
                         angle = CType(TrigTextBox1.Text, Single)
-                        opposite = CType(TrigTextBox2.Text, Single)
-                        c1 = angle / 180 * Math.PI
-                        result = Math.Sin(c1) * opposite
+                        hypotenuse = CType(TrigTextBox2.Text, Single)
+                        radians = angle / 180 * Math.PI
+                        result = Math.Sin(radians) * hypotenuse
 
                         sub1 = "radians = angle / 180 * Math.PI"
                         sub2 = "result = Math.Sin(radians) * hypotenuse"
@@ -112,8 +102,8 @@ Partial Public Class Form1
                     If b = 1 Then
                         angle = CType(TrigTextBox1.Text, Single)
                         adjacent = CType(TrigTextBox2.Text, Single)
-                        c1 = angle / 180 * Math.PI
-                        result = adjacent / Math.Cos(c1)
+                        radians = angle / 180 * Math.PI
+                        result = adjacent / Math.Cos(radians)
 
                         sub1 = "radians = angle / 180 * Math.PI"
                         sub2 = "result = adjacent / Math.Cos(radians)"
@@ -122,123 +112,121 @@ Partial Public Class Form1
                     ElseIf b = 3 Then
                         angle = CType(TrigTextBox1.Text, Single)
                         adjacent = CType(TrigTextBox2.Text, Single)
-                        c1 = angle / 180 * Math.PI
-                        result = Math.Tan(c1) * adjacent
+                        radians = angle / 180 * Math.PI
+                        result = Math.Tan(radians) * adjacent
 
                         sub1 = "radians = angle / 180 * Math.PI"
                         sub2 = "result = Math.Tan(radians) * adjacent"
                     End If
 
-                    'angle and hyp
+                    'angle and opp
                 ElseIf TrigListBox2.SelectedIndex = 3 Then
 
-                    'find adj
+                    'find hyp
                     If b = 1 Then
                         angle = CType(TrigTextBox1.Text, Single)
-                        hypotenuse = CType(TrigTextBox2.Text, Single)
-                        c1 = angle / 180 * Math.PI
-                        result = hypotenuse / Math.Sin(c1)
+                        opposite = CType(TrigTextBox2.Text, Single)
+                        radians = angle / 180 * Math.PI
+                        result = opposite / Math.Sin(radians)
 
                         sub1 = "radians = angle / 180 * Math.PI"
                         sub2 = "result = opposite / Math.Sin(radians)"
 
-                        'find opp
+                        'find adj
                     ElseIf b = 2 Then
                         angle = CType(TrigTextBox1.Text, Single)
-                        hypotenuse = CType(TrigTextBox2.Text, Single)
+                        opposite = CType(TrigTextBox2.Text, Single)
                         ' Uses the complement of the angle. For example, 30 becomes 60 / 180 * PI
                         ' = 1.0472.
-                        c1 = (90 - angle) / 180 * Math.PI
-                        result = Math.Tan(c1) * hypotenuse
+                        radians = (90 - angle) / 180 * Math.PI
+                        result = Math.Tan(radians) * opposite
 
                         sub1 = "radians = (90 - angle) / 180 * Math.PI"
                         sub2 = "result = Math.Tan(radians) * opposite"
                     End If
 
                 Else
-                    Dim check1 As String
-                    check1 = "Incorrect selection *."
-                    MessageBox.Show(check1, "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    MessageBox.Show("Incorrect selection *.", "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End If
 
             ElseIf TrigListBox1.SelectedIndex = 1 Then
 
-                'opp and angle
+                'hyp and angle
                 If TrigListBox2.SelectedIndex = 0 Then
-                    'find hyp
+                    'find adj
                     If b = 2 Then
 
                         ' Each value is read from the text box paired with the list box that names
                         ' it. With the lists swapped, TrigTextBox2 holds the angle here.
                         angle = CType(TrigTextBox2.Text, Single)
-                        opposite = CType(TrigTextBox1.Text, Single)
-                        c1 = angle / 180 * Math.PI
-                        result = Math.Cos(c1) * opposite
+                        hypotenuse = CType(TrigTextBox1.Text, Single)
+                        radians = angle / 180 * Math.PI
+                        result = Math.Cos(radians) * hypotenuse
 
                         sub1 = "radians = angle / 180 * Math.PI"
                         sub2 = "result = Math.Cos(radians) * hypotenuse"
 
-                        'find adj
+                        'find opp
                     ElseIf b = 3 Then
                         angle = CType(TrigTextBox2.Text, Single)
-                        opposite = CType(TrigTextBox1.Text, Single)
-                        c1 = angle / 180 * Math.PI
-                        result = Math.Sin(c1) * opposite
+                        hypotenuse = CType(TrigTextBox1.Text, Single)
+                        radians = angle / 180 * Math.PI
+                        result = Math.Sin(radians) * hypotenuse
 
 
                         sub1 = "radians = angle / 180 * Math.PI"
                         sub2 = "result = Math.Sin(radians) * hypotenuse"
                     End If
 
-                    'opposite and adjacent
+                    'hypotenuse and adjacent
                 ElseIf TrigListBox2.SelectedIndex = 2 Then
-                    'find hyp
+                    'find angle
                     If b = 0 Then
 
-                        opposite = CType(TrigTextBox1.Text, Single)
+                        hypotenuse = CType(TrigTextBox1.Text, Single)
                         adjacent = CType(TrigTextBox2.Text, Single)
                         ' Math.Acos returns radians in 0..PI. A ratio outside -1..1 gives NaN
                         ' rather than an exception, so NaN is what gets displayed.
-                        c1 = Math.Acos(adjacent / opposite)
+                        radians = Math.Acos(adjacent / hypotenuse)
                         ' Radians to degrees. For example, Acos(0.5) = 1.0472 gives 60.
-                        result = c1 * 180 / Math.PI
+                        result = radians * 180 / Math.PI
 
                         sub1 = "radians = Math.Acos(adjacent / hypotenuse)"
                         sub2 = "result = radians * 180 / Math.PI"
 
-                        'find adjacent
+                        'find opposite
                     ElseIf b = 3 Then
-                        opposite = CType(TrigTextBox1.Text, Single)
+                        hypotenuse = CType(TrigTextBox1.Text, Single)
                         adjacent = CType(TrigTextBox2.Text, Single)
                         ' Math.Sqrt of a negative number returns NaN without throwing, so inputs
                         ' that make the difference negative show NaN.
-                        result = Math.Sqrt(opposite * opposite - adjacent * adjacent)
+                        result = Math.Sqrt(hypotenuse * hypotenuse - adjacent * adjacent)
 
                         sub1 = "result = Math.Sqrt((hypotenuse * hypotenuse) - (adjacent * adjacent))"
 
                     End If
 
-                    'opposite and hypotenuse
+                    'hypotenuse and opposite
                 ElseIf TrigListBox2.SelectedIndex = 3 Then
                     'find adjacent
                     If b = 2 Then
 
-                        opposite = CType(TrigTextBox1.Text, Single)
-                        hypotenuse = CType(TrigTextBox2.Text, Single)
+                        hypotenuse = CType(TrigTextBox1.Text, Single)
+                        opposite = CType(TrigTextBox2.Text, Single)
 
-                        result = Math.Sqrt((opposite * opposite - hypotenuse * hypotenuse))
+                        result = Math.Sqrt((hypotenuse * hypotenuse - opposite * opposite))
 
                         sub1 = "result = Math.Sqrt((hypotenuse * hypotenuse) - (opposite * opposite))"
 
                         'find angle
                     ElseIf b = 0 Then
-                        opposite = CType(TrigTextBox1.Text, Single)
-                        hypotenuse = CType(TrigTextBox2.Text, Single)
+                        hypotenuse = CType(TrigTextBox1.Text, Single)
+                        opposite = CType(TrigTextBox2.Text, Single)
 
-                        adjacent = Math.Sqrt((opposite * opposite) - (hypotenuse * hypotenuse))
+                        adjacent = Math.Sqrt((hypotenuse * hypotenuse) - (opposite * opposite))
 
-                        c1 = Math.Acos(adjacent / opposite)
-                        result = c1 * 180 / Math.PI
+                        radians = Math.Acos(adjacent / hypotenuse)
+                        result = radians * 180 / Math.PI
 
 
                         sub1 = "adjacent = Math.Sqrt((hypotenuse * hypotenuse) - (opposite * opposite))"
@@ -248,9 +236,7 @@ Partial Public Class Form1
                     End If
 
                 Else
-                    Dim check1 As String
-                    check1 = "Incorrect selection **."
-                    MessageBox.Show(check1, "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    MessageBox.Show("Incorrect selection **.", "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End If
 
             ElseIf TrigListBox1.SelectedIndex = 2 Then
@@ -261,8 +247,8 @@ Partial Public Class Form1
                     If b = 1 Then
                         angle = CType(TrigTextBox2.Text, Single)
                         adjacent = CType(TrigTextBox1.Text, Single)
-                        c1 = angle / 180 * Math.PI
-                        result = adjacent / Math.Cos(c1)
+                        radians = angle / 180 * Math.PI
+                        result = adjacent / Math.Cos(radians)
 
                         sub1 = "radians = angle / 180 * Math.PI"
                         sub2 = "result = adjacent / Math.Cos(radians)"
@@ -272,47 +258,47 @@ Partial Public Class Form1
                     ElseIf b = 3 Then
                         angle = CType(TrigTextBox2.Text, Single)
                         adjacent = CType(TrigTextBox1.Text, Single)
-                        c1 = angle / 180 * Math.PI
-                        result = Math.Tan(c1) * adjacent
+                        radians = angle / 180 * Math.PI
+                        result = Math.Tan(radians) * adjacent
 
                         sub1 = "radians = angle / 180 * Math.PI"
                         sub2 = "result = Math.Tan(radians) * adjacent"
                     End If
 
-                    'adjacent and opposite
-                ElseIf TrigListBox2.SelectedIndex = 1 Then
-                    If b = 0 Then
-
-                        opposite = CType(TrigTextBox2.Text, Single)
-                        adjacent = CType(TrigTextBox1.Text, Single)
-                        c1 = Math.Acos(adjacent / opposite)
-                        result = c1 * 180 / Math.PI
-
-                        sub1 = "radians = Math.Acos(adjacent / hypotenuse)"
-                        sub2 = "result = radians * 180 / Math.PI"
-
-                        'find adjacent
-                    ElseIf b = 3 Then
-                        opposite = CType(TrigTextBox2.Text, Single)
-                        adjacent = CType(TrigTextBox1.Text, Single)
-                        result = Math.Sqrt(opposite * opposite - adjacent * adjacent)
-
-                        sub1 = "result = Math.Sqrt((hypotenuse * hypotenuse) - (adjacent * adjacent))"
-                    End If
-
                     'adjacent and hypotenuse
-                ElseIf TrigListBox2.SelectedIndex = 3 Then
-
-                    'find opposite
+                ElseIf TrigListBox2.SelectedIndex = 1 Then
                     If b = 0 Then
 
                         hypotenuse = CType(TrigTextBox2.Text, Single)
                         adjacent = CType(TrigTextBox1.Text, Single)
-                        ' Sum of squares. For example, 3 and 4 give Sqrt(9 + 16) = 5.
-                        opposite = Math.Sqrt((hypotenuse * hypotenuse) + (adjacent * adjacent))
+                        radians = Math.Acos(adjacent / hypotenuse)
+                        result = radians * 180 / Math.PI
 
-                        c1 = Math.Acos(adjacent / opposite)
-                        result = c1 * 180 / Math.PI
+                        sub1 = "radians = Math.Acos(adjacent / hypotenuse)"
+                        sub2 = "result = radians * 180 / Math.PI"
+
+                        'find opposite
+                    ElseIf b = 3 Then
+                        hypotenuse = CType(TrigTextBox2.Text, Single)
+                        adjacent = CType(TrigTextBox1.Text, Single)
+                        result = Math.Sqrt(hypotenuse * hypotenuse - adjacent * adjacent)
+
+                        sub1 = "result = Math.Sqrt((hypotenuse * hypotenuse) - (adjacent * adjacent))"
+                    End If
+
+                    'adjacent and opposite
+                ElseIf TrigListBox2.SelectedIndex = 3 Then
+
+                    'find angle
+                    If b = 0 Then
+
+                        opposite = CType(TrigTextBox2.Text, Single)
+                        adjacent = CType(TrigTextBox1.Text, Single)
+                        ' Sum of squares. For example, 3 and 4 give Sqrt(9 + 16) = 5.
+                        hypotenuse = Math.Sqrt((opposite * opposite) + (adjacent * adjacent))
+
+                        radians = Math.Acos(adjacent / hypotenuse)
+                        result = radians * 180 / Math.PI
 
                         sub1 = "hypotenuse = Math.Sqrt((opposite * opposite) + (adjacent * adjacent))"
                         sub2 = "radians = Math.Acos(adjacent / hypotenuse)"
@@ -320,47 +306,45 @@ Partial Public Class Form1
 
                     ElseIf b = 1 Then
 
-                        hypotenuse = CType(TrigTextBox2.Text, Single)
+                        opposite = CType(TrigTextBox2.Text, Single)
                         adjacent = CType(TrigTextBox1.Text, Single)
 
-                        result = Math.Sqrt((hypotenuse * hypotenuse) + (adjacent * adjacent))
+                        result = Math.Sqrt((opposite * opposite) + (adjacent * adjacent))
 
                         sub1 = "result = Math.Sqrt((opposite * opposite) + (adjacent * adjacent))"
 
                     End If
 
                 Else
-                    Dim check1 As String
-                    check1 = "Incorrect selection ***."
-                    MessageBox.Show(check1, "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    MessageBox.Show("Incorrect selection ***.", "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End If
 
             ElseIf TrigListBox1.SelectedIndex = 3 Then
 
-                'hypotenuse and angle
+                'opposite and angle
                 If TrigListBox2.SelectedIndex = 0 Then
-                    'find adj
+                    'find hyp
                     If b = 1 Then
                         angle = CType(TrigTextBox2.Text, Single)
-                        hypotenuse = CType(TrigTextBox1.Text, Single)
-                        c1 = angle / 180 * Math.PI
-                        result = hypotenuse / Math.Sin(c1)
+                        opposite = CType(TrigTextBox1.Text, Single)
+                        radians = angle / 180 * Math.PI
+                        result = opposite / Math.Sin(radians)
 
                         sub1 = "radians = angle / 180 * Math.PI"
                         sub2 = "result = opposite / Math.Sin(radians)"
-                        'find opp
+                        'find adj
                     ElseIf b = 2 Then
                         angle = CType(TrigTextBox2.Text, Single)
-                        hypotenuse = CType(TrigTextBox1.Text, Single)
-                        c1 = (90 - angle) / 180 * Math.PI
-                        result = Math.Tan(c1) * hypotenuse
+                        opposite = CType(TrigTextBox1.Text, Single)
+                        radians = (90 - angle) / 180 * Math.PI
+                        result = Math.Tan(radians) * opposite
 
                         sub1 = "radians = (90 - angle) / 180 * Math.PI"
                         sub3 = "result = Math.Tan(radians) * opposite"
                     End If
 
 
-                    'hypotenuse and opposite
+                    'opposite and hypotenuse
                 ElseIf TrigListBox2.SelectedIndex = 1 Then
                     If b = 0 Then
 
@@ -368,8 +352,8 @@ Partial Public Class Form1
                         hypotenuse = CType(TrigTextBox2.Text, Single)
                         adjacent = Math.Sqrt((hypotenuse * hypotenuse) - (opposite * opposite))
 
-                        c1 = Math.Acos(adjacent / hypotenuse)
-                        result = c1 * 180 / Math.PI
+                        radians = Math.Acos(adjacent / hypotenuse)
+                        result = radians * 180 / Math.PI
 
 
                         sub1 = "adjacent = Math.Sqrt((hypotenuse * hypotenuse) - (opposite * opposite))"
@@ -385,18 +369,18 @@ Partial Public Class Form1
                         sub2 = "result = Math.Sqrt((hypotenuse * hypotenuse) - (opposite * opposite))"
 
                     End If
-                    'hypotenuse and adjacent
+                    'opposite and adjacent
                 ElseIf TrigListBox2.SelectedIndex = 2 Then
 
-                    'find opp
+                    'find angle
                     If b = 0 Then
 
                         opposite = CType(TrigTextBox1.Text, Single)
                         adjacent = CType(TrigTextBox2.Text, Single)
                         hypotenuse = Math.Sqrt((opposite * opposite) + (adjacent * adjacent))
 
-                        c1 = Math.Acos(adjacent / hypotenuse)
-                        result = c1 * 180 / Math.PI
+                        radians = Math.Acos(adjacent / hypotenuse)
+                        result = radians * 180 / Math.PI
 
                         sub1 = "hypotenuse = Math.Sqrt((opposite * opposite) + (adjacent * adjacent))"
                         sub2 = "radians = Math.Acos(adjacent / hypotenuse)"
@@ -412,14 +396,10 @@ Partial Public Class Form1
                     End If
 
                 Else
-                    Dim check1 As String
-                    check1 = "Incorrect selection ****."
-                    MessageBox.Show(check1, "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    MessageBox.Show("Incorrect selection ****.", "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End If
             Else
-                Dim check1 As String
-                check1 = "Incorrect selection."
-                MessageBox.Show(check1, "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                MessageBox.Show("Incorrect selection.", "Missing input data", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Function
             End If
 
@@ -437,23 +417,19 @@ Partial Public Class Form1
     ''' Buttons 3 to 6 ask for list index 0 to 3 in that order.
     ''' </summary>
     Private Sub TrigButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrigButton3.Click
-        Dim calculate As String
-        calculate = TrigCalculate(0)
+        TrigCalculate(0)
     End Sub
 
     Private Sub TrigButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrigButton4.Click
-        Dim calculate As String
-        calculate = TrigCalculate(1)
+        TrigCalculate(1)
     End Sub
 
     Private Sub TrigButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrigButton5.Click
-        Dim calculate As String
-        calculate = TrigCalculate(2)
+        TrigCalculate(2)
     End Sub
 
     Private Sub TrigButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrigButton6.Click
-        Dim calculate As String
-        calculate = TrigCalculate(3)
+        TrigCalculate(3)
     End Sub
 
     ''' <summary>
@@ -524,15 +500,15 @@ Partial Public Class Form1
         'show the new form
         frmDays.ShowDialog()
 
-        Dim y As Integer      'year
+        Dim days As Integer
 
         ' Implicit String-to-Integer conversion. Fractional text is rounded, and empty or
         ' non-numeric text throws InvalidCastException, which nothing in this handler catches.
-        y = frmDays.TextBoxNumberDays.Text
+        days = frmDays.TextBoxNumberDays.Text
 
         ' Zero counts as no result and leaves Field3 as it was.
-        If y <> 0 Then
-            Field3.Text = y
+        If days <> 0 Then
+            Field3.Text = days
         End If
 
     End Sub
