@@ -112,10 +112,6 @@ Partial Public Class Form1
 
             End If
 
-            Dim xx, yy, zz As Single
-            xx = 0
-            yy = 0
-            zz = 0
             ' clear the output texts
             TextBoxRadius.Text = 0
             TextBoxCircumference.Text = 0
@@ -777,7 +773,7 @@ Partial Public Class Form1
         Dim p2 As Point
         Dim p3 As Point
         Dim redpen As Pen
-        Dim bluepen As Pen
+        Dim graypen As Pen
         Dim blackpen As Pen
         Dim r As Rectangle
 
@@ -793,12 +789,12 @@ Partial Public Class Form1
             g.Clear(SystemColors.Control)
 
             blackpen = New Pen(Color.Black, 2)
-            bluepen = New Pen(Color.Gray, 3)
+            graypen = New Pen(Color.Gray, 3)
             redpen = New Pen(Color.Red, 2)
 
 
             r = New Rectangle(2, 2, 200, 200)
-            g.DrawEllipse(bluepen, r)
+            g.DrawEllipse(graypen, r)
 
             p1 = New Point(103, 103)
             ' h is half the chord in pixels. Y grows downward on screen, so the chord lies below

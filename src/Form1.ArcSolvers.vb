@@ -135,21 +135,21 @@ Partial Public Class Form1
                 up_guess_rad = d
                 outp.Circumference = up_guess_rad * Math.PI * 2
                 ' |2*(90 - half angle) - 180| is the full central angle in degrees.
-                Dim tmp_ang_d As Single = Math.Abs(arc_o_circ_deg * 2 - 180)
+                Dim angle_d As Single = Math.Abs(arc_o_circ_deg * 2 - 180)
                 outp.Angle = Math.Abs(arc_o_circ_deg * 2 - 180)
                 outp.Width = width
                 Dim x As Single = Math.Sqrt(up_guess_rad * up_guess_rad - w_o_2 * w_o_2)
                 If Math.Abs(x) <= 0.00001 Then x = d
                 ' Past a semicircle the centre lies inside the segment, so the apothem counts
                 ' negative, as in archeight.
-                If tmp_ang_d > 180 Then x = -x
+                If angle_d > 180 Then x = -x
                 Dim y As Single = up_guess_rad - x
                 outp.Height = y
                 outp.Radius = up_guess_rad
                 outp.Apothem = x
                 outp.Arc = arc
                 ' Sector area minus the triangle of half width times apothem.
-                outp.Area = d * d * Math.PI / 360 * tmp_ang_d - w_o_2 * x
+                outp.Area = d * d * Math.PI / 360 * angle_d - w_o_2 * x
                 Return True
             End If
             If error_rad < 0 Then Exit For
@@ -327,7 +327,7 @@ Partial Public Class Form1
                 up_guess_rad = d
                 outp.Circumference = up_guess_rad * Math.PI * 2
                 outp.Radius = up_guess_rad
-                Dim up_guess_circ_dega As Single = Math.Abs(arc_o_circ_deg * 2 - 180)
+                Dim angle_d As Single = Math.Abs(arc_o_circ_deg * 2 - 180)
                 outp.Angle = Math.Abs(arc_o_circ_deg * 2 - 180)
                 Dim y As Single = Math.Sqrt(up_guess_rad * up_guess_rad - ap * ap)
                 y = y * 2
@@ -339,7 +339,7 @@ Partial Public Class Form1
                 outp.Apothem = ap
                 outp.Arc = arc
                 Dim z As Single = y / 2
-                outp.Area = d * d * Math.PI / 360 * up_guess_circ_dega - z * ap
+                outp.Area = d * d * Math.PI / 360 * angle_d - z * ap
                 Return True
             End If
             If error_rad < 0 Then Exit For
@@ -356,7 +356,7 @@ Partial Public Class Form1
                 up_guess_rad = d
                 outp.Circumference = up_guess_rad * Math.PI * 2
                 outp.Radius = up_guess_rad
-                Dim monkey_c As Single = Math.Abs(arc_o_circ_deg * 2 - 180)
+                Dim angle_d As Single = Math.Abs(arc_o_circ_deg * 2 - 180)
                 outp.Angle = Math.Abs(arc_o_circ_deg * 2 - 180)
                 Dim x As Single = Math.Sqrt(up_guess_rad * up_guess_rad - ap * ap)
                 x = x * 2
@@ -368,7 +368,7 @@ Partial Public Class Form1
                 outp.Apothem = ap
                 outp.Arc = arc
                 Dim y As Single = x / 2
-                outp.Area = d * d * Math.PI / 360 * monkey_c - y * ap
+                outp.Area = d * d * Math.PI / 360 * angle_d - y * ap
                 Return True
             End If
             step_d = step_d / 2
@@ -405,16 +405,16 @@ Partial Public Class Form1
         Dim error_rad As Single
         Dim width_adj As Single
         Dim circ As Single
-        Dim arc As Single
+        Dim lowradius As Single
         Dim error_x As Single
         Dim i As Integer
         Dim guess_rad As Single
         Dim up_guess_circ As Single
-        Dim bad_adj As Single
+        Dim apothem As Single
         error_rad = 0
         guess_rad = 0.001
-        bad_adj = 0
-        arc = 0.001
+        apothem = 0
+        lowradius = 0.001
 
         ' error_rad is height - r*(1 - cos(angle/2)), which falls as the radius grows, so doubling
         ' stops at the first radius past the root. A zero angle keeps the error equal to height,
@@ -422,21 +422,21 @@ Partial Public Class Form1
         ' 1, apothem 0.7071, width 1.4142, arc 1.5708.
         For i = 1 To 100
             guess_rad = guess_rad * 2
-            bad_adj = Math.Cos(angle / 2 / 180 * Math.PI) * guess_rad
-            rad_res = bad_adj + height
+            apothem = Math.Cos(angle / 2 / 180 * Math.PI) * guess_rad
+            rad_res = apothem + height
             error_rad = rad_res - guess_rad
             If Math.Abs(error_rad) < 0.0001 Then
-                ' Subtracting error_x sets the radius to bad_adj + height, so radius, apothem and
+                ' Subtracting error_x sets the radius to apothem + height, so radius, apothem and
                 ' height agree exactly.
-                error_x = guess_rad - bad_adj - height
+                error_x = guess_rad - apothem - height
                 If Math.Abs(error_x) > 0.1 Then Return False   'did not find a fine enough solution in 400 iterations   Can happen in theory, but if so, can't give precise answer.
                 guess_rad = guess_rad - error_x
-                bad_adj = guess_rad - height
+                apothem = guess_rad - height
                 outp.Radius = guess_rad
                 outp.Angle = angle
-                outp.Apothem = bad_adj   ' apothem
-                width_adj = Math.Sqrt(guess_rad * guess_rad - bad_adj * bad_adj)
-                outp.Area = guess_rad * guess_rad * Math.PI / 360 * angle - width_adj * bad_adj
+                outp.Apothem = apothem
+                width_adj = Math.Sqrt(guess_rad * guess_rad - apothem * apothem)
+                outp.Area = guess_rad * guess_rad * Math.PI / 360 * angle - width_adj * apothem
                 up_guess_circ = guess_rad * Math.PI * 2
                 outp.Circumference = up_guess_circ
                 outp.Height = height
@@ -446,19 +446,19 @@ Partial Public Class Form1
                 Return True     'solution found
             End If
             If error_rad < 0 Then Exit For
-            ' arc holds the last radius that still gave a positive error, not an arc length.
-            arc = guess_rad
+            ' lowradius holds the last radius that still gave a positive error.
+            lowradius = guess_rad
         Next
 
-        ' The root lies between arc and twice arc, so the search starts at the midpoint, 1.5 times
-        ' arc. Because arc starts at 0.001, a segment whose radius is below 0.001 is never
-        ' bracketed.
-        up_guess_rad = arc / 2
-        guess_rad = arc + up_guess_rad
+        ' The root lies between lowradius and twice lowradius, so the search starts at the midpoint,
+        ' 1.5 times lowradius. Because lowradius starts at 0.001, a segment whose radius is below
+        ' 0.001 is never bracketed.
+        up_guess_rad = lowradius / 2
+        guess_rad = lowradius + up_guess_rad
 
         For i = 1 To 300
-            bad_adj = Math.Cos(angle / 2 / 180 * Math.PI) * guess_rad
-            rad_res = bad_adj + height
+            apothem = Math.Cos(angle / 2 / 180 * Math.PI) * guess_rad
+            rad_res = apothem + height
             error_rad = rad_res - guess_rad
             If error_rad < 0 Then
                 up_guess_rad = up_guess_rad / 2
@@ -468,20 +468,20 @@ Partial Public Class Form1
                 guess_rad = guess_rad + up_guess_rad
             End If
             ' guess_rad was already stepped above, so error_x compares the stepped guess with the
-            ' old bad_adj. Subtracting it restores radius = bad_adj + height, and the 0.1 check
+            ' old apothem. Subtracting it restores radius = apothem + height, and the 0.1 check
             ' rejects a step that moved too far.
             If Math.Abs(error_rad) < 0.0001 Then
-                error_x = guess_rad - bad_adj - height
+                error_x = guess_rad - apothem - height
                 If Math.Abs(error_x) > 0.1 Then Return False   'did not find a fine enough solution in 400 iterations   Can happen in theory, but if so, can't give precise answer.
                 guess_rad = guess_rad - error_x
-                bad_adj = guess_rad - height
+                apothem = guess_rad - height
                 outp.Radius = guess_rad
                 outp.Angle = angle
-                outp.Apothem = bad_adj   ' apothem
+                outp.Apothem = apothem
                 ' width_adj is half the width; the triangle subtracted from the sector is half
                 ' width times apothem.
-                width_adj = Math.Sqrt(guess_rad * guess_rad - bad_adj * bad_adj)
-                outp.Area = guess_rad * guess_rad * Math.PI / 360 * angle - width_adj * bad_adj
+                width_adj = Math.Sqrt(guess_rad * guess_rad - apothem * apothem)
+                outp.Area = guess_rad * guess_rad * Math.PI / 360 * angle - width_adj * apothem
                 circ = guess_rad * Math.PI * 2
                 outp.Circumference = circ
                 outp.Height = height

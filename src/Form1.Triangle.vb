@@ -4,7 +4,7 @@ Partial Public Class Form1
 #Region " definitions"
 #End Region
 #Region "Triangle"
-    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonTriangleCalc.Click
+    Private Sub ButtonTriangleCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonTriangleCalc.Click
         Try
             Dim area As Single = 0
             Dim ref As Single = 0
@@ -70,12 +70,12 @@ Partial Public Class Form1
                     ' searches for the opposite side instead. A return of 0 means no solution was
                     ' found.
                     If angle > 90 Then
-                        Dim angleee As Double = calcsuperangle(angle, sidelengths(1), sidelengths(2))
-                        If angleee = 0 Then
+                        Dim oppositeside As Double = calcsuperangle(angle, sidelengths(1), sidelengths(2))
+                        If oppositeside = 0 Then
                             MessageBox.Show("Incompatible data.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Exit Sub
                         End If
-                        sidelengths(0) = CSng(angleee)
+                        sidelengths(0) = CSng(oppositeside)
                         base = Math.Max(sidelengths(0), sidelengths(1))
                         base = Math.Max(base, sidelengths(2))
                     Else
@@ -93,17 +93,17 @@ Partial Public Class Form1
             ' angles on the longest side are then at most 90 degrees, so the height lands inside
             ' it and the Acos steps below hold. For 3;4;5 the order becomes 5;3;4.
             If Not sidelengths(0) = base Then
-                Dim slsl(2) As Single
-                slsl(0) = sidelengths(0)
-                slsl(1) = sidelengths(1)
-                slsl(2) = sidelengths(2)
-                sidelengths(0) = slsl(1)
-                sidelengths(1) = slsl(2)
-                sidelengths(2) = slsl(0)
+                Dim original(2) As Single
+                original(0) = sidelengths(0)
+                original(1) = sidelengths(1)
+                original(2) = sidelengths(2)
+                sidelengths(0) = original(1)
+                sidelengths(1) = original(2)
+                sidelengths(2) = original(0)
                 If Not sidelengths(0) = base Then
-                    sidelengths(0) = slsl(2)
-                    sidelengths(1) = slsl(0)
-                    sidelengths(2) = slsl(1)
+                    sidelengths(0) = original(2)
+                    sidelengths(1) = original(0)
+                    sidelengths(2) = original(1)
                 End If
             End If
 
@@ -209,18 +209,16 @@ Partial Public Class Form1
     Public Function calcsuperangle(ByVal angle As Double, ByVal sideA As Double, ByVal sideB As Double) As Double
         Dim thisa As Double = 0
         Dim ca As Double
-        Dim cb As Double
         Dim longside As Double = 0
         Dim shortside As Double = 0
         Dim height As Double
         Dim diffheight As Double
         Dim angle_b As Double = 0
         Dim angle_a As Double
-        Dim angle_c As Double
         Dim angle_b_b As Double
         Dim angle_c_b As Double
         Dim overlap As Double
-        Dim calccalccalc As Double
+        Dim hypotenuse As Double
         Dim diviser As Double
         Dim i As Integer
 
@@ -267,13 +265,13 @@ Partial Public Class Form1
 
                 angle_b = 180 - angle - angle_b 'angle B
                 angle_b_b = angle_b / 180 * Math.PI 'angle b
-                calccalccalc = (hheight / Math.Sin(angle_b_b))
-                calccalccalc = Math.Abs(calccalccalc)
-                Dim toalen As Double = Math.Sqrt((calccalccalc) ^ 2 - (hheight) ^ 2)
+                hypotenuse = (hheight / Math.Sin(angle_b_b))
+                hypotenuse = Math.Abs(hypotenuse)
+                Dim toalen As Double = Math.Sqrt((hypotenuse) ^ 2 - (hheight) ^ 2)
 
-                ' A pass succeeds when calccalccalc matches diviser to within 0.01. The result is
+                ' A pass succeeds when hypotenuse matches diviser to within 0.01. The result is
                 ' then scaled back by 100 and rounded to three decimals.
-                diffheight = calccalccalc - diviser
+                diffheight = hypotenuse - diviser
                 If Math.Abs(diffheight) < 0.01 Then
                     thisa = (toalen + boverlap) / 100
                     thisa = Math.Round(thisa, 3)
@@ -281,13 +279,13 @@ Partial Public Class Form1
                     Exit Function
                 End If
 
-                ' The step is halved only when calccalccalc is not above diviser. diviser then
-                ' moves one step towards calccalccalc, so the search narrows like a bisection.
-                If (calccalccalc) / diviser > 1 Then
+                ' The step is halved only when hypotenuse is not above diviser. diviser then
+                ' moves one step towards hypotenuse, so the search narrows like a bisection.
+                If (hypotenuse) / diviser > 1 Then
                 Else
                     overlap = overlap / 2
                 End If
-                If diviser > calccalccalc Then
+                If diviser > hypotenuse Then
                     diviser = diviser - overlap
                 Else
                     diviser = diviser + overlap
@@ -440,7 +438,7 @@ Partial Public Class Form1
     ''' tb is the text box clicked last. Before any click it is Nothing, and the swallowed exception
     ''' leaves the item doing nothing.
     ''' </summary>
-    Private Sub CutToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem2.Click
+    Private Sub UndoToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem2.Click
         Try
             If tb.CanUndo Then
                 tb.Undo()
@@ -471,7 +469,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub CopyToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem2.Click
+    Private Sub CopyToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem2.Click
         Try
             If Not tb.SelectedText = "" Then
                 Dim s As String = tb.SelectedText
@@ -483,7 +481,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub PasteToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem2.Click
+    Private Sub PasteToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem2.Click
         Try
             If Clipboard.GetDataObject().GetDataPresent(DataFormats.Text) Then
                 Dim s As String = CStr(Clipboard.GetDataObject().GetData(DataFormats.Text))
@@ -541,7 +539,6 @@ Partial Public Class Form1
 
     Private Sub ButtonNrDays_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNrDays.Click
         frmDays.ShowDialog()
-        Dim u As Integer = CInt(frmDays.TextBoxNumberDays.Text)
     End Sub
 
     Private Sub ButtonConversions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonConversions.Click
