@@ -40,7 +40,6 @@ Public Class FormFinance2
             ComboBoxYearDays.Visible = False
         End If
         TextBoxResult2.Text = ""
-        TextBoxResult2.Text = ""
     End Sub
 
     Private Sub Buttoninsertrow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonInsertRow.Click
@@ -149,35 +148,35 @@ Public Class FormFinance2
     Private Function IRRcalc2(ByVal termsvar As Integer) As Single
         'this routine will not normally be used. 
         Dim PVvar As Single
-        Dim cashflow As Single
+        Dim increment As Single
         Dim cashflowdisc As Single
-        Dim cinc As Single
-        cinc = (-2.1) / termsvar
-        cashflow = cinc
+        Dim irrvar As Single
+        irrvar = (-2.1) / termsvar
+        increment = irrvar
         If totalvar <> 0 Then
             For i As Integer = 0 To 24
-                cashflow = cashflow / 2
+                increment = increment / 2
                 PVvar = 0
                 For J As Integer = 0 To 250
                     ' Each row is a run of equal payments at the start of each period. Its present
                     ' value at the row start is then discounted back over the row's offset.
-                    cashflowdisc = PV(cinc, cflowarray(J, 0), cflowarray(J, 1), 0, DueDate.BegOfPeriod)
+                    cashflowdisc = PV(irrvar, cflowarray(J, 0), cflowarray(J, 1), 0, DueDate.BegOfPeriod)
                     'the payments are discounted using an end of year to integralize period
-                    cashflowdisc = cashflowdisc / ((1 + cinc) ^ (cflowarray(J, 2)))
+                    cashflowdisc = cashflowdisc / ((1 + irrvar) ^ (cflowarray(J, 2)))
 
                     PVvar = PVvar + cashflowdisc
                 Next
                 If Math.Abs(PVvar) < 0.001 Then
                     Exit For
                 ElseIf PVvar > 0 Then
-                    cinc = cinc - cashflow
+                    irrvar = irrvar - increment
                 ElseIf PVvar < 0 Then
-                    cinc = cinc + cashflow
+                    irrvar = irrvar + increment
                 End If
             Next
         End If
 
-        Return (cinc)
+        Return (irrvar)
     End Function
 
     Private Sub ButtonIRR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonIRR.Click
@@ -210,7 +209,7 @@ Public Class FormFinance2
     ''' </summary>
     Private Function IRRcalc(ByVal termsvar As Integer) As Single
         Dim PVvar As Single
-        Dim cashflow As Double
+        Dim increment As Double
         Dim cashflowdisc As Single
         Dim sign As Integer = 0
         Dim returnstring As String = createcflowtable()
@@ -230,29 +229,29 @@ Public Class FormFinance2
                 Next i
                 sign = 1
             End If
-            Dim cinc As Single = 2 / termsvar
-            cashflow = cinc
+            Dim irrvar As Single = 2 / termsvar
+            increment = irrvar
             If totalvar <> 0 Then
                 For i As Integer = 0 To 24
-                    cashflow = cashflow / 2
+                    increment = increment / 2
                     PVvar = 0
                     For J As Integer = 0 To 250
-                        cashflowdisc = PV(cinc, cflowarray(J, 0), cflowarray(J, 1), 0, DueDate.BegOfPeriod)
+                        cashflowdisc = PV(irrvar, cflowarray(J, 0), cflowarray(J, 1), 0, DueDate.BegOfPeriod)
                         'the payments are discounted using an end of year to integralize period
-                        cashflowdisc = cashflowdisc / ((1 + cinc) ^ (cflowarray(J, 2)))
+                        cashflowdisc = cashflowdisc / ((1 + irrvar) ^ (cflowarray(J, 2)))
 
                         PVvar = PVvar + cashflowdisc
                     Next
                     If Math.Abs(PVvar) < 0.001 Then
                         Exit For
                     ElseIf PVvar > 0 Then
-                        cinc = cinc - cashflow
+                        irrvar = irrvar - increment
                     ElseIf PVvar < 0 Then
-                        cinc = cinc + cashflow
+                        irrvar = irrvar + increment
                     End If
                 Next
             End If
-            Return (cinc)
+            Return (irrvar)
         End If
     End Function
 
@@ -419,7 +418,7 @@ Public Class FormFinance2
         data_index = Array.IndexOf(data1, sender)
         If data_index >= 0 Then
             LabelPeriod.Text = ""
-            LabelPeriod.Text = "Period: " & CType(getperiod(data_index + VScrollBar1.Value), String)
+            LabelPeriod.Text = "Period: " & getperiod(data_index + VScrollBar1.Value)
             ' tb is the box the keypad, Delete key and edit shortcuts act on.
             tb = data1(data_index)
         End If
@@ -430,7 +429,7 @@ Public Class FormFinance2
         data_index = Array.IndexOf(data2, sender)
         If data_index >= 0 Then
             LabelPeriod.Text = ""
-            LabelPeriod.Text = "Period: " & CType(getperiod(data_index + VScrollBar1.Value), String)
+            LabelPeriod.Text = "Period: " & getperiod(data_index + VScrollBar1.Value)
             tb = data2(data_index)
         End If
     End Sub
@@ -566,12 +565,12 @@ Public Class FormFinance2
             AddHandler data2(i).KeyDown, AddressOf TextBoxData2_KeyDown
         Next
 
-        Dim st As Integer
-        Dim RowTop, ColLeft As Integer
+        Dim buttonWidth As Integer
+        Dim topMargin, leftMargin As Integer
         ' Keypad grid with a 46-pixel pitch and 44-pixel keys, 3 columns wide and 5 rows high.
-        st = 46
-        RowTop = 6
-        ColLeft = 6
+        buttonWidth = 46
+        topMargin = 6
+        leftMargin = 6
         Panel1.Width = 149
         Panel1.Height = 240
         'make pictureboxes
@@ -581,129 +580,129 @@ Public Class FormFinance2
             b(i).BackColor = Color.Black
             Select Case i
                 Case 0
-                    b(i).Left = ColLeft
-                    b(i).Top = RowTop + (st * 3)
-                    b(i).Width = st - 2
-                    b(i).Height = st - 2
+                    b(i).Left = leftMargin
+                    b(i).Top = topMargin + (buttonWidth * 3)
+                    b(i).Width = buttonWidth - 2
+                    b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 1
-                    b(i).Left = ColLeft
-                    b(i).Top = RowTop + (st * 2)
-                    b(i).Width = st - 2
-                    b(i).Height = st - 2
+                    b(i).Left = leftMargin
+                    b(i).Top = topMargin + (buttonWidth * 2)
+                    b(i).Width = buttonWidth - 2
+                    b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True
                     Panel1.Controls.Add(b(i))
 
                 Case 2
-                    b(i).Left = ColLeft + st
-                    b(i).Top = RowTop + (st * 2)
-                    b(i).Width = st - 2
-                    b(i).Height = st - 2
+                    b(i).Left = leftMargin + buttonWidth
+                    b(i).Top = topMargin + (buttonWidth * 2)
+                    b(i).Width = buttonWidth - 2
+                    b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True
                     Panel1.Controls.Add(b(i))
 
                 Case 3
-                    b(i).Left = ColLeft + (st * 2)
-                    b(i).Top = RowTop + (st * 2)
-                    b(i).Width = st - 2
-                    b(i).Height = st - 2
+                    b(i).Left = leftMargin + (buttonWidth * 2)
+                    b(i).Top = topMargin + (buttonWidth * 2)
+                    b(i).Width = buttonWidth - 2
+                    b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 4
-                    b(i).Left = ColLeft
-                    b(i).Top = RowTop + (st * 1)
-                    b(i).Width = st - 2
-                    b(i).Height = st - 2
+                    b(i).Left = leftMargin
+                    b(i).Top = topMargin + (buttonWidth * 1)
+                    b(i).Width = buttonWidth - 2
+                    b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True
                     Panel1.Controls.Add(b(i))
 
                 Case 5
-                    b(i).Left = ColLeft + st
-                    b(i).Top = RowTop + (st * 1)
-                    b(i).Width = st - 2
-                    b(i).Height = st - 2
+                    b(i).Left = leftMargin + buttonWidth
+                    b(i).Top = topMargin + (buttonWidth * 1)
+                    b(i).Width = buttonWidth - 2
+                    b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True
                     Panel1.Controls.Add(b(i))
 
                 Case 6
-                    b(i).Left = ColLeft + (st * 2)
-                    b(i).Top = RowTop + (st * 1)
-                    b(i).Width = st - 2
-                    b(i).Height = st - 2
+                    b(i).Left = leftMargin + (buttonWidth * 2)
+                    b(i).Top = topMargin + (buttonWidth * 1)
+                    b(i).Width = buttonWidth - 2
+                    b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 7
-                    b(i).Left = ColLeft
-                    b(i).Top = RowTop
-                    b(i).Width = st - 2
-                    b(i).Height = st - 2
+                    b(i).Left = leftMargin
+                    b(i).Top = topMargin
+                    b(i).Width = buttonWidth - 2
+                    b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 8
-                    b(i).Left = ColLeft + st
-                    b(i).Top = RowTop
-                    b(i).Width = st - 2
-                    b(i).Height = st - 2
+                    b(i).Left = leftMargin + buttonWidth
+                    b(i).Top = topMargin
+                    b(i).Width = buttonWidth - 2
+                    b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 9
-                    b(i).Left = ColLeft + (st * 2)
-                    b(i).Top = RowTop
-                    b(i).Width = st - 2
-                    b(i).Height = st - 2
+                    b(i).Left = leftMargin + (buttonWidth * 2)
+                    b(i).Top = topMargin
+                    b(i).Width = buttonWidth - 2
+                    b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 10
-                    b(i).Left = ColLeft + st
-                    b(i).Top = RowTop + (st * 4)
-                    b(i).Width = st - 2
-                    b(i).Height = st - 2
+                    b(i).Left = leftMargin + buttonWidth
+                    b(i).Top = topMargin + (buttonWidth * 4)
+                    b(i).Width = buttonWidth - 2
+                    b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(17)
                     b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 ' backspace key
                 Case 11
-                    b(i).Left = ColLeft
-                    b(i).Top = RowTop + (st * 4)
-                    b(i).Width = st - 2
-                    b(i).Height = st - 2
+                    b(i).Left = leftMargin
+                    b(i).Top = topMargin + (buttonWidth * 4)
+                    b(i).Width = buttonWidth - 2
+                    b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(18)
                     b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 'decimal key
                 Case 12
-                    b(i).Left = ColLeft + (st * 1)
-                    b(i).Top = RowTop + (st * 3)
-                    b(i).Width = st - 2
-                    b(i).Height = st - 2
+                    b(i).Left = leftMargin + (buttonWidth * 1)
+                    b(i).Top = topMargin + (buttonWidth * 3)
+                    b(i).Width = buttonWidth - 2
+                    b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(10)
                     b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 ' minus key (a -sign)
                 Case 13
-                    b(i).Left = ColLeft + (st * 2)
-                    b(i).Top = RowTop + (st * 3)
-                    b(i).Width = st - 2
-                    b(i).Height = st - 2
+                    b(i).Left = leftMargin + (buttonWidth * 2)
+                    b(i).Top = topMargin + (buttonWidth * 3)
+                    b(i).Width = buttonWidth - 2
+                    b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(25)
                     b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 14
-                    b(i).Left = ColLeft + (st * 2)
-                    b(i).Top = RowTop + (st * 4)
-                    b(i).Width = st - 2
-                    b(i).Height = st - 2
+                    b(i).Left = leftMargin + (buttonWidth * 2)
+                    b(i).Top = topMargin + (buttonWidth * 4)
+                    b(i).Width = buttonWidth - 2
+                    b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(27)
                     b(i).Visible = True
                     Panel1.Controls.Add(b(i))
@@ -719,25 +718,25 @@ Public Class FormFinance2
         Try
             ' Keys 0–9 type their own index as a digit. 10 clears, 11 deletes the last character,
             ' 12 adds decsep once, 13 puts a minus sign only in an empty box, and 14 sends Tab.
-            Dim L As Integer = Array.IndexOf(b, sender)
-            b(L).BorderStyle = BorderStyle.None
+            Dim num As Integer = Array.IndexOf(b, sender)
+            b(num).BorderStyle = BorderStyle.None
             Application.DoEvents()
-            If L = 10 Then
+            If num = 10 Then
                 tb.Text = ""
-            ElseIf L = 11 Then
+            ElseIf num = 11 Then
                 If tb.Text <> "" Then
                     tb.Text = tb.Text.Substring(0, tb.Text.Length - 1)
                 End If
-            ElseIf L = 12 Then
+            ElseIf num = 12 Then
                 If tb.Text.IndexOf(decsep) = -1 Then tb.Text = tb.Text + decsep
-            ElseIf L = 13 Then
+            ElseIf num = 13 Then
                 If tb.Text = "" Then tb.Text = "-"
 
-            ElseIf L = 14 Then
+            ElseIf num = 14 Then
                 'send a "tab" keypress event to the active control
                 My.Computer.Keyboard.SendKeys("{TAB}")
             Else
-                tb.Text = tb.Text + CType(L, String)
+                tb.Text = tb.Text + CType(num, String)
             End If
             ' The caret goes to the end before focus returns, so later typing appends.
             tb.SelectionStart = tb.TextLength
@@ -787,7 +786,7 @@ Public Class FormFinance2
     ''' The items in the hidden MenuStripInvisible exist to supply Ctrl+Z/X/C/V, and these handlers
     ''' act on tb. An unset tb is absorbed by the Try.
     ''' </summary>
-    Private Sub UndoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem2.Click
+    Private Sub UndoToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem2.Click
         Try
             If tb.CanUndo Then
                 tb.Undo()
@@ -815,7 +814,7 @@ Public Class FormFinance2
         End Try
     End Sub
 
-    Private Sub CopyToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem2.Click
+    Private Sub CopyToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem2.Click
         'copy from textbox
         Try
             If tb.SelectedText <> "" Then
@@ -827,7 +826,7 @@ Public Class FormFinance2
         End Try
     End Sub
 
-    Private Sub PasteToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem2.Click
+    Private Sub PasteToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem2.Click
         Try
             If Clipboard.GetDataObject().GetDataPresent(DataFormats.Text) Then
                 Dim s As String, L As Integer
