@@ -44,10 +44,11 @@ Public Partial Class FormFinance
         ComboBoxDue.Items.Add("Due in advance")
         ComboBoxDue.SelectedIndex = 0
 
-        ' M is the cell pitch. Each tile is M-2 = 44 px, leaving a 2 px gap. Row r starts at 6 +
-        ' 46*r, so the bottom row (r = 4) spans 190 to 234, which fits the 240 px panel height.
-        Dim M As Integer = 46
-        Dim Lft0 As Integer = 6 : Dim Top0 As Integer = 6
+        ' buttonWidth is the cell pitch. Each tile is buttonWidth-2 = 44 px, leaving a 2 px gap.
+        ' Row r starts at 6 + 46*r, so the bottom row (r = 4) spans 190 to 234, which fits the
+        ' 240 px panel height.
+        Dim buttonWidth As Integer = 46
+        Dim leftMargin As Integer = 6 : Dim topMargin As Integer = 6
         Panel1.Width = 149 : Panel1.Height = 240
 
         For i = 0 To 14
@@ -59,65 +60,65 @@ Public Partial Class FormFinance
             ' tile 13, and row 4 holds tiles 11, 10 and 14.
             Select Case i
                 Case 0
-                    b(i).Left = Lft0 : b(i).Top = Top0 + M * 3 : b(i).Width = M - 2 : b(i).Height = M - 2
+                    b(i).Left = leftMargin : b(i).Top = topMargin + buttonWidth * 3 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     ' Digit tiles use the image at their own index. Tiles 10 to 14 take fixed
                     ' entries from the same list, so that list's order must stay as it is.
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True : Panel1.Controls.Add(b(i))
                 Case 1
-                    b(i).Left = Lft0 : b(i).Top = Top0 + M * 2 : b(i).Width = M - 2 : b(i).Height = M - 2
+                    b(i).Left = leftMargin : b(i).Top = topMargin + buttonWidth * 2 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True : Panel1.Controls.Add(b(i))
                 Case 2
-                    b(i).Left = Lft0 + M : b(i).Top = Top0 + M * 2 : b(i).Width = M - 2 : b(i).Height = M - 2
+                    b(i).Left = leftMargin + buttonWidth : b(i).Top = topMargin + buttonWidth * 2 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True : Panel1.Controls.Add(b(i))
                 Case 3
-                    b(i).Left = Lft0 + M * 2 : b(i).Top = Top0 + M * 2 : b(i).Width = M - 2 : b(i).Height = M - 2
+                    b(i).Left = leftMargin + buttonWidth * 2 : b(i).Top = topMargin + buttonWidth * 2 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True : Panel1.Controls.Add(b(i))
                 Case 4
-                    b(i).Left = Lft0 : b(i).Top = Top0 + M * 1 : b(i).Width = M - 2 : b(i).Height = M - 2
+                    b(i).Left = leftMargin : b(i).Top = topMargin + buttonWidth * 1 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True : Panel1.Controls.Add(b(i))
                 Case 5
-                    b(i).Left = Lft0 + M : b(i).Top = Top0 + M * 1 : b(i).Width = M - 2 : b(i).Height = M - 2
+                    b(i).Left = leftMargin + buttonWidth : b(i).Top = topMargin + buttonWidth * 1 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True : Panel1.Controls.Add(b(i))
                 Case 6
-                    b(i).Left = Lft0 + M * 2 : b(i).Top = Top0 + M * 1 : b(i).Width = M - 2 : b(i).Height = M - 2
+                    b(i).Left = leftMargin + buttonWidth * 2 : b(i).Top = topMargin + buttonWidth * 1 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True : Panel1.Controls.Add(b(i))
                 Case 7
-                    b(i).Left = Lft0 : b(i).Top = Top0 : b(i).Width = M - 2 : b(i).Height = M - 2
+                    b(i).Left = leftMargin : b(i).Top = topMargin : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True : Panel1.Controls.Add(b(i))
                 Case 8
-                    b(i).Left = Lft0 + M : b(i).Top = Top0 : b(i).Width = M - 2 : b(i).Height = M - 2
+                    b(i).Left = leftMargin + buttonWidth : b(i).Top = topMargin : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True : Panel1.Controls.Add(b(i))
                 Case 9
-                    b(i).Left = Lft0 + M * 2 : b(i).Top = Top0 : b(i).Width = M - 2 : b(i).Height = M - 2
+                    b(i).Left = leftMargin + buttonWidth * 2 : b(i).Top = topMargin : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i)
                     b(i).Visible = True : Panel1.Controls.Add(b(i))
                 Case 10
-                    b(i).Left = Lft0 + M : b(i).Top = Top0 + M * 4 : b(i).Width = M - 2 : b(i).Height = M - 2
+                    b(i).Left = leftMargin + buttonWidth : b(i).Top = topMargin + buttonWidth * 4 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(17)
                     b(i).Visible = True : Panel1.Controls.Add(b(i))
                 Case 11
-                    b(i).Left = Lft0 : b(i).Top = Top0 + M * 4 : b(i).Width = M - 2 : b(i).Height = M - 2
+                    b(i).Left = leftMargin : b(i).Top = topMargin + buttonWidth * 4 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(18)
                     b(i).Visible = True : Panel1.Controls.Add(b(i))
                 Case 12
-                    b(i).Left = Lft0 + M * 1 : b(i).Top = Top0 + M * 3 : b(i).Width = M - 2 : b(i).Height = M - 2
+                    b(i).Left = leftMargin + buttonWidth * 1 : b(i).Top = topMargin + buttonWidth * 3 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(10)
                     b(i).Visible = True : Panel1.Controls.Add(b(i))
                 Case 13
-                    b(i).Left = Lft0 + M * 2 : b(i).Top = Top0 + M * 3 : b(i).Width = M - 2 : b(i).Height = M - 2
+                    b(i).Left = leftMargin + buttonWidth * 2 : b(i).Top = topMargin + buttonWidth * 3 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(25)
                     b(i).Visible = True : Panel1.Controls.Add(b(i))
                 Case 14
-                    b(i).Left = Lft0 + M * 2 : b(i).Top = Top0 + M * 4 : b(i).Width = M - 2 : b(i).Height = M - 2
+                    b(i).Left = leftMargin + buttonWidth * 2 : b(i).Top = topMargin + buttonWidth * 4 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(27)
                     b(i).Visible = True : Panel1.Controls.Add(b(i))
             End Select
@@ -394,7 +395,7 @@ Public Partial Class FormFinance
         tb = Field4
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelCalcDays.LinkClicked
+    Private Sub LinkLabelCalcDays_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelCalcDays.LinkClicked
         ' Calculate the number days between dates
 
         If ComboBoxYearDays1.SelectedIndex = 1 Then
@@ -449,7 +450,6 @@ Public Partial Class FormFinance
         Catch ex As Exception ' Invalid button
             Beep()
         End Try
-        Exit Sub
 
     End Sub
 
@@ -507,7 +507,7 @@ Public Partial Class FormFinance
         If Not IsNumeric(s) And s <> DECSEP And s <> "-" And Asc(s) <> 8 Then e.Handled = True
     End Sub
 
-    Private Sub UndoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem2.Click
+    Private Sub UndoToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem2.Click
         Try
             If tb.CanUndo Then tb.Undo()
         Catch ex As Exception
@@ -530,7 +530,7 @@ Public Partial Class FormFinance
         End Try
     End Sub
 
-    Private Sub CopyToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem2.Click
+    Private Sub CopyToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem2.Click
         Try
             If Not tb.SelectedText = "" Then
                 Dim str As String : str = tb.SelectedText
@@ -540,7 +540,7 @@ Public Partial Class FormFinance
         End Try
     End Sub
 
-    Private Sub PasteToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem2.Click
+    Private Sub PasteToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem2.Click
         Try
             If Clipboard.GetDataObject.GetDataPresent(DataFormats.Text) Then
                 Dim data As String : data = Clipboard.GetDataObject.GetData(DataFormats.Text)
