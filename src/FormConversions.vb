@@ -22,11 +22,11 @@ Public Class FormConversions
 
         ButtonNr.Visible = False
 
-        ' b1 is the grid pitch. Each picture is b1 - 2 = 44 px, which leaves a 2 px gap. a1 and a2
-        ' are 6 px margins, so column 2 starts at 6 + 46 * 2 = 98.
-        Dim b1 As Integer = 46
-        Dim a1 As Integer = 6
-        Dim a2 As Integer = 6
+        ' buttonWidth is the grid pitch. Each picture is buttonWidth - 2 = 44 px, which leaves a 2 px
+        ' gap. leftMargin and topMargin are 6 px margins, so column 2 starts at 6 + 46 * 2 = 98.
+        Dim buttonWidth As Integer = 46
+        Dim leftMargin As Integer = 6
+        Dim topMargin As Integer = 6
 
         ' Five rows fit: the bottom row starts at 6 + 46 * 4 = 190 and ends at 234, inside 240.
         Panel1.Width = 149
@@ -46,106 +46,106 @@ Public Class FormConversions
             ' needs at least 26 images.
             Select Case j
                 Case 0
-                    b(j).Left = a1
-                    b(j).Top = a2 + b1 * 3
-                    b(j).Width = b1 - 2
-                    b(j).Height = b1 - 2
+                    b(j).Left = leftMargin
+                    b(j).Top = topMargin + buttonWidth * 3
+                    b(j).Width = buttonWidth - 2
+                    b(j).Height = buttonWidth - 2
                     b(j).Image = frmCalculator.ImageList2.Images(j)
                     b(j).Visible = True
                     Panel1.Controls.Add(b(j))
                 Case 1
-                    b(j).Left = a1
-                    b(j).Top = (a2 + b1 * 2)
-                    b(j).Width = b1 - 2
-                    b(j).Height = b1 - 2
+                    b(j).Left = leftMargin
+                    b(j).Top = (topMargin + buttonWidth * 2)
+                    b(j).Width = buttonWidth - 2
+                    b(j).Height = buttonWidth - 2
                     b(j).Image = frmCalculator.ImageList2.Images(j)
                     b(j).Visible = True
                     Panel1.Controls.Add(b(j))
                 Case 2
-                    b(j).Left = (a1 + b1)
-                    b(j).Top = (a2 + b1 * 2)
-                    b(j).Width = b1 - 2
-                    b(j).Height = b1 - 2
+                    b(j).Left = (leftMargin + buttonWidth)
+                    b(j).Top = (topMargin + buttonWidth * 2)
+                    b(j).Width = buttonWidth - 2
+                    b(j).Height = buttonWidth - 2
                     b(j).Image = frmCalculator.ImageList2.Images(j)
                     b(j).Visible = True
                     Panel1.Controls.Add(b(j))
                 Case 3
-                    b(j).Left = (a1 + b1 * 2)
-                    b(j).Top = (a2 + b1 * 2)
-                    b(j).Width = b1 - 2
-                    b(j).Height = b1 - 2
+                    b(j).Left = (leftMargin + buttonWidth * 2)
+                    b(j).Top = (topMargin + buttonWidth * 2)
+                    b(j).Width = buttonWidth - 2
+                    b(j).Height = buttonWidth - 2
                     b(j).Image = frmCalculator.ImageList2.Images(j)
                     b(j).Visible = True
                     Panel1.Controls.Add(b(j))
                 Case 4
-                    b(j).Left = a1
-                    b(j).Top = (a2 + b1 * 1)
-                    b(j).Width = b1 - 2
-                    b(j).Height = b1 - 2
+                    b(j).Left = leftMargin
+                    b(j).Top = (topMargin + buttonWidth * 1)
+                    b(j).Width = buttonWidth - 2
+                    b(j).Height = buttonWidth - 2
                     b(j).Image = frmCalculator.ImageList2.Images(j)
                     b(j).Visible = True
                     Panel1.Controls.Add(b(j))
                 Case 5
-                    b(j).Left = (a1 + b1)
-                    b(j).Top = (a2 + b1 * 1)
-                    b(j).Width = b1 - 2
-                    b(j).Height = b1 - 2
+                    b(j).Left = (leftMargin + buttonWidth)
+                    b(j).Top = (topMargin + buttonWidth * 1)
+                    b(j).Width = buttonWidth - 2
+                    b(j).Height = buttonWidth - 2
                     b(j).Image = frmCalculator.ImageList2.Images(j)
                     b(j).Visible = True
                     Panel1.Controls.Add(b(j))
                 Case 6
-                    b(j).Left = (a1 + b1 * 2)
-                    b(j).Top = (a2 + b1 * 1)
-                    b(j).Width = b1 - 2
-                    b(j).Height = b1 - 2
+                    b(j).Left = (leftMargin + buttonWidth * 2)
+                    b(j).Top = (topMargin + buttonWidth * 1)
+                    b(j).Width = buttonWidth - 2
+                    b(j).Height = buttonWidth - 2
                     b(j).Image = frmCalculator.ImageList2.Images(j)
                     b(j).Visible = True
                     Panel1.Controls.Add(b(j))
                 Case 7
-                    b(j).Left = a1
-                    b(j).Top = a2
-                    b(j).Width = b1 - 2
-                    b(j).Height = b1 - 2
+                    b(j).Left = leftMargin
+                    b(j).Top = topMargin
+                    b(j).Width = buttonWidth - 2
+                    b(j).Height = buttonWidth - 2
                     b(j).Image = frmCalculator.ImageList2.Images(j)
                     b(j).Visible = True
                     Panel1.Controls.Add(b(j))
                 Case 8
-                    b(j).Left = (a1 + b1)
-                    b(j).Top = a2
-                    b(j).Width = b1 - 2
-                    b(j).Height = b1 - 2
+                    b(j).Left = (leftMargin + buttonWidth)
+                    b(j).Top = topMargin
+                    b(j).Width = buttonWidth - 2
+                    b(j).Height = buttonWidth - 2
                     b(j).Image = frmCalculator.ImageList2.Images(j)
                     b(j).Visible = True
                     Panel1.Controls.Add(b(j))
                 Case 9
-                    b(j).Left = (a1 + b1 * 2)
-                    b(j).Top = a2
-                    b(j).Width = b1 - 2
-                    b(j).Height = b1 - 2
+                    b(j).Left = (leftMargin + buttonWidth * 2)
+                    b(j).Top = topMargin
+                    b(j).Width = buttonWidth - 2
+                    b(j).Height = buttonWidth - 2
                     b(j).Image = frmCalculator.ImageList2.Images(j)
                     b(j).Visible = True
                     Panel1.Controls.Add(b(j))
                 Case 11
-                    b(j).Left = a1
-                    b(j).Top = (a2 + b1 * 4)
-                    b(j).Width = b1 - 2
-                    b(j).Height = b1 - 2
+                    b(j).Left = leftMargin
+                    b(j).Top = (topMargin + buttonWidth * 4)
+                    b(j).Width = buttonWidth - 2
+                    b(j).Height = buttonWidth - 2
                     b(j).Image = frmCalculator.ImageList2.Images(18)
                     b(j).Visible = True
                     Panel1.Controls.Add(b(j))
                 Case 12
-                    b(j).Left = (a1 + b1 * 1)
-                    b(j).Top = (a2 + b1 * 3)
-                    b(j).Width = b1 - 2
-                    b(j).Height = b1 - 2
+                    b(j).Left = (leftMargin + buttonWidth * 1)
+                    b(j).Top = (topMargin + buttonWidth * 3)
+                    b(j).Width = buttonWidth - 2
+                    b(j).Height = buttonWidth - 2
                     b(j).Image = frmCalculator.ImageList2.Images(10)
                     b(j).Visible = True
                     Panel1.Controls.Add(b(j))
                 Case 13
-                    b(j).Left = (a1 + b1 * 2)
-                    b(j).Top = (a2 + b1 * 3)
-                    b(j).Width = b1 - 2
-                    b(j).Height = b1 - 2
+                    b(j).Left = (leftMargin + buttonWidth * 2)
+                    b(j).Top = (topMargin + buttonWidth * 3)
+                    b(j).Width = buttonWidth - 2
+                    b(j).Height = buttonWidth - 2
                     b(j).Image = frmCalculator.ImageList2.Images(25)
                     b(j).Visible = True
                     Panel1.Controls.Add(b(j))
@@ -329,7 +329,7 @@ Public Class FormConversions
             ' r(0) is unused. Example: 10 Inches = 25.4 Centimeters, since "0.###" keeps at most 3
             ' decimals and drops trailing zeros.
             Dim r(20) As String
-            Dim value As Single = CType(n, Single)
+            Dim value As Single = n
 
             r(1) = CStr(value) & " Inches = " & Format(value * 2.54, "0.###") & " Centimeters"
             r(5) = CStr(value) & " Centimeters = " & Format(value / 2.54, "0.###") & " Inches"
@@ -385,7 +385,7 @@ Public Class FormConversions
     ''' These handlers belong to items of the hidden MenuStripInvisible that carry Ctrl+Z, X, C and
     ''' V. If tb is Nothing, the exception is swallowed and nothing happens.
     ''' </summary>
-    Private Sub UndoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem2.Click
+    Private Sub UndoToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem2.Click
         Try
             If tb.CanUndo Then
                 tb.Undo()
@@ -409,7 +409,7 @@ Public Class FormConversions
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub CopyToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem2.Click
+    Private Sub CopyToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem2.Click
         Try
             If tb.SelectedText <> "" Then
                 Dim mySelectedText As String = tb.SelectedText
@@ -418,7 +418,7 @@ Public Class FormConversions
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub PasteToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem2.Click
+    Private Sub PasteToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem2.Click
         Try
             If Clipboard.GetDataObject().GetDataPresent(DataFormats.Text) Then
                 Dim str As String = CType(Clipboard.GetDataObject().GetData(DataFormats.Text), String)

@@ -16,7 +16,7 @@ Public Class FormIrrTriangle
         Me.Width = 510
         Me.Height = 380
         Me.Left = 0
-        Me.Top = 58 + 10
+        Me.Top = 68
         ButtonNr.Visible = False
         BoxSideA.Items.Add("Side a")
         BoxSideA.Items.Add("Angle BC")
@@ -27,81 +27,81 @@ Public Class FormIrrTriangle
         BoxSideC.Items.Add("Side c")
         BoxSideC.Items.Add("Angle AB")
         BoxSideC.SelectedIndex = 0
-        Dim y, X, n As Integer
-        n = 46
-        y = 6
-        X = 6
+        Dim topMargin, leftMargin, buttonWidth As Integer
+        buttonWidth = 46
+        topMargin = 6
+        leftMargin = 6
         Panel1.Width = 149
         Panel1.Height = 240
 
-        ' The keypad is a grid with a pitch of n = 46 and buttons of n - 2, which leaves a 2 pixel
-        ' gap. For 0 to 9 the array index equals the digit, because the mouse handler appends the
-        ' index itself. The 7 to 9 row is on top, as on a calculator pad.
+        ' The keypad is a grid with a pitch of buttonWidth = 46 and buttons of buttonWidth - 2, which
+        ' leaves a 2 pixel gap. For 0 to 9 the array index equals the digit, because the mouse
+        ' handler appends the index itself. The 7 to 9 row is on top, as on a calculator pad.
         For i As Integer = 0 To 14
             b(i) = New PictureBox
             b(i).SizeMode = PictureBoxSizeMode.Normal
             b(i).BackColor = Color.Black
             Select Case i
                 Case 0
-                    b(i).Left = X : b(i).Top = y + n * 3 : b(i).Width = n - 2 : b(i).Height = n - 2
+                    b(i).Left = leftMargin : b(i).Top = topMargin + buttonWidth * 3 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i) : b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 1
-                    b(i).Left = X : b(i).Top = y + n * 2 : b(i).Width = n - 2 : b(i).Height = n - 2
+                    b(i).Left = leftMargin : b(i).Top = topMargin + buttonWidth * 2 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i) : b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 2
-                    b(i).Left = X + n : b(i).Top = y + n * 2 : b(i).Width = n - 2 : b(i).Height = n - 2
+                    b(i).Left = leftMargin + buttonWidth : b(i).Top = topMargin + buttonWidth * 2 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i) : b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 3
-                    b(i).Left = X + n * 2 : b(i).Top = y + n * 2 : b(i).Width = n - 2 : b(i).Height = n - 2
+                    b(i).Left = leftMargin + buttonWidth * 2 : b(i).Top = topMargin + buttonWidth * 2 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i) : b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 4
-                    b(i).Left = X : b(i).Top = y + n * 1 : b(i).Width = n - 2 : b(i).Height = n - 2
+                    b(i).Left = leftMargin : b(i).Top = topMargin + buttonWidth * 1 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i) : b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 5
-                    b(i).Left = X + n : b(i).Top = y + n * 1 : b(i).Width = n - 2 : b(i).Height = n - 2
+                    b(i).Left = leftMargin + buttonWidth : b(i).Top = topMargin + buttonWidth * 1 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i) : b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 6
-                    b(i).Left = X + n * 2 : b(i).Top = y + n * 1 : b(i).Width = n - 2 : b(i).Height = n - 2
+                    b(i).Left = leftMargin + buttonWidth * 2 : b(i).Top = topMargin + buttonWidth * 1 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i) : b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 7
-                    b(i).Left = X : b(i).Top = y + n * 0 : b(i).Width = n - 2 : b(i).Height = n - 2
+                    b(i).Left = leftMargin : b(i).Top = topMargin + buttonWidth * 0 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i) : b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 8
-                    b(i).Left = X + n : b(i).Top = y + n * 0 : b(i).Width = n - 2 : b(i).Height = n - 2
+                    b(i).Left = leftMargin + buttonWidth : b(i).Top = topMargin + buttonWidth * 0 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i) : b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 9
-                    b(i).Left = X + n * 2 : b(i).Top = y + n * 0 : b(i).Width = n - 2 : b(i).Height = n - 2
+                    b(i).Left = leftMargin + buttonWidth * 2 : b(i).Top = topMargin + buttonWidth * 0 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(i) : b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 10
-                    b(i).Left = X + n : b(i).Top = y + n * 4 : b(i).Width = n - 2 : b(i).Height = n - 2
+                    b(i).Left = leftMargin + buttonWidth : b(i).Top = topMargin + buttonWidth * 4 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(17) : b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 11
-                    b(i).Left = X : b(i).Top = y + n * 4 : b(i).Width = n - 2 : b(i).Height = n - 2
+                    b(i).Left = leftMargin : b(i).Top = topMargin + buttonWidth * 4 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(18) : b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 12
-                    b(i).Left = X + n * 1 : b(i).Top = y + n * 3 : b(i).Width = n - 2 : b(i).Height = n - 2
+                    b(i).Left = leftMargin + buttonWidth * 1 : b(i).Top = topMargin + buttonWidth * 3 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(10) : b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                 Case 13
-                    b(i).Left = X + n * 2 : b(i).Top = y + n * 3 : b(i).Width = n - 2 : b(i).Height = n - 2
+                    b(i).Left = leftMargin + buttonWidth * 2 : b(i).Top = topMargin + buttonWidth * 3 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(25) : b(i).Visible = True
                     Panel1.Controls.Add(b(i))
                     ' The minus button starts disabled, but the handler still has a branch for it.
                     b(i).Enabled = False
                 Case 14
-                    b(i).Left = X + n * 2 : b(i).Top = y + n * 4 : b(i).Width = n - 2 : b(i).Height = n - 2
+                    b(i).Left = leftMargin + buttonWidth * 2 : b(i).Top = topMargin + buttonWidth * 4 : b(i).Width = buttonWidth - 2 : b(i).Height = buttonWidth - 2
                     b(i).Image = frmCalculator.ImageList2.Images(27) : b(i).Visible = True
                     Panel1.Controls.Add(b(i))
             End Select
@@ -115,7 +115,7 @@ Public Class FormIrrTriangle
         LabelArea.Text = ""
     End Sub
     Public Function calculatetriangle(ByVal selA As Integer, ByVal selB As Integer, ByVal selC As Integer, ByVal sideA As Double, ByVal sideB As Double, ByVal sideC As Double) As Boolean
-        Dim anglesum As Double = 0
+        Dim radians As Double = 0
         ' A contains BC
         ' B contains AC
         ' C contains AB
@@ -123,7 +123,7 @@ Public Class FormIrrTriangle
         Aa = 0
         Ab = 0
         Ac = 0
-        Dim n As Integer = 3 ' Antal decimaler
+        Dim decimals As Integer = 3
         Try
             If sideA <= 0 Then Return False
             If sideB <= 0 Then Return False
@@ -148,9 +148,9 @@ Public Class FormIrrTriangle
                 If sideB = 0 Then
                     Dim x As Double = 0
                     Dim y2 As Double = 0
-                    anglesum = Ab / 180 * Math.PI
-                    y2 = Math.Sin(anglesum) * sideC
-                    x = Math.Cos(anglesum) * sideC
+                    radians = Ab / 180 * Math.PI
+                    y2 = Math.Sin(radians) * sideC
+                    x = Math.Cos(radians) * sideC
                     ' Law of cosines done with coordinates: side a lies on the x axis and side c
                     ' is turned by the given angle. For a = 3, c = 4 and 90 degrees, x = 0 and y2
                     ' = 4, so b = 5.
@@ -161,9 +161,9 @@ Public Class FormIrrTriangle
                 If sideA = 0 Then
                     Dim x As Double = 0
                     Dim y2 As Double = 0
-                    anglesum = Aa / 180 * Math.PI
-                    y2 = Math.Sin(anglesum) * sideC
-                    x = Math.Cos(anglesum) * sideC
+                    radians = Aa / 180 * Math.PI
+                    y2 = Math.Sin(radians) * sideC
+                    x = Math.Cos(radians) * sideC
                     sideA = Math.Sqrt(Math.Pow((sideB - x), 2) + Math.Pow(y2, 2))
                 End If
             End If
@@ -171,9 +171,9 @@ Public Class FormIrrTriangle
                 If sideC = 0 Then
                     Dim x As Double = 0
                     Dim y2 As Double = 0
-                    anglesum = Ac / 180 * Math.PI
-                    y2 = Math.Sin(anglesum) * sideB
-                    x = Math.Cos(anglesum) * sideB
+                    radians = Ac / 180 * Math.PI
+                    y2 = Math.Sin(radians) * sideB
+                    x = Math.Cos(radians) * sideB
                     sideC = Math.Sqrt(Math.Pow((sideA - x), 2) + Math.Pow(y2, 2))
                 End If
             End If
@@ -194,41 +194,40 @@ Public Class FormIrrTriangle
             hB = Area * 2 / sideB
             hC = Area * 2 / sideC
             '--------------------------------------Angles
-            Dim x2, x1 As Single
+            Dim x2 As Single
             x2 = 0
-            x1 = 0
             Dim strAngle As String = "" ' String with 3 words - alfa beta gamma
             ' The height is dropped onto the longest side, so its foot lies on that side and each
             ' base angle is acos of the adjacent part over the slanted side. For 3, 4, 5: hC =
             ' 2.4, x2 = sqrt(16 - 5.76) = 3.2, and acos(3.2 / 4) = 36.87 degrees.
             If sideC > sideA And sideC > sideB Then '  sideC is longest side 
                 x2 = Math.Sqrt((sideB * sideB) - (hC * hC)) '  x2=distance from b to x up to C
-                anglesum = Math.Acos(x2 / sideB)
-                Ab = (anglesum) * 180 / Math.PI
+                radians = Math.Acos(x2 / sideB)
+                Ab = (radians) * 180 / Math.PI
                 x2 = Math.Sqrt((sideA * sideA) - (hC * hC))
-                anglesum = Math.Acos(x2 / sideA)
-                Aa = (anglesum) * 180 / Math.PI
+                radians = Math.Acos(x2 / sideA)
+                Aa = (radians) * 180 / Math.PI
                 Ac = 180 - Aa - Ab
                 ' Each angle is labelled by the sides that form it, so the printed order differs
                 ' between the two branches even though the labels match.
-                strAngle = "AB=" & Math.Round(Ac, n) & "   AC=" & Math.Round(Aa, n) & "   BC=" & Math.Round(Ab, n)
+                strAngle = "AB=" & Math.Round(Ac, decimals) & "   AC=" & Math.Round(Aa, decimals) & "   BC=" & Math.Round(Ab, decimals)
             Else
                 x2 = Math.Sqrt((sideB * sideB) - (hA * hA))
-                anglesum = Math.Acos(x2 / sideB)
-                Aa = (anglesum) * 180 / Math.PI
+                radians = Math.Acos(x2 / sideB)
+                Aa = (radians) * 180 / Math.PI
                 x2 = Math.Sqrt((sideC * sideC) - (hA * hA))
-                anglesum = Math.Acos(x2 / sideC)
-                Ab = (anglesum) * 180 / Math.PI
+                radians = Math.Acos(x2 / sideC)
+                Ab = (radians) * 180 / Math.PI
                 ' When b is the longest side and the angle between a and c is obtuse, the height
                 ' falls outside side a and acos gives the acute supplement.
                 If sideB * sideB > sideA * sideA + sideC * sideC Then Ab = 180 - Ab
                 Ac = 180 - Aa - Ab
-                strAngle = "AB=" & Math.Round(Aa, n) & "   AC=" & Math.Round(Ab, n) & "   BC = " & Math.Round(Ac, n)
+                strAngle = "AB=" & Math.Round(Aa, decimals) & "   AC=" & Math.Round(Ab, decimals) & "   BC = " & Math.Round(Ac, decimals)
             End If
-            LabelSides.Text = "Side:   A=" & Math.Round(sideA, n) & "   B=" & Math.Round(sideB, n) & "   C=" & Math.Round(sideC, n)
-            LabelHeights.Text = "Height: A=" & Math.Round(hA, n) & "   B=" & Math.Round(hB, n) & "   C=" & Math.Round(hC, n)
+            LabelSides.Text = "Side:   A=" & Math.Round(sideA, decimals) & "   B=" & Math.Round(sideB, decimals) & "   C=" & Math.Round(sideC, decimals)
+            LabelHeights.Text = "Height: A=" & Math.Round(hA, decimals) & "   B=" & Math.Round(hB, decimals) & "   C=" & Math.Round(hC, decimals)
             LabelAngles.Text = "Angle:  " & strAngle
-            LabelArea.Text = "Area:   " & Math.Round(Area, n)
+            LabelArea.Text = "Area:   " & Math.Round(Area, decimals)
             Return True
         Catch ex As Exception
             Return False
@@ -392,9 +391,9 @@ Public Class FormIrrTriangle
             MessageBox.Show("When two angles are specified, the angle values must not be higher than 90", "Error", MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Return False
         End If
-        Dim anglesumA, anglesumB As Double
-        anglesumA = Aa / 180 * Math.PI
-        anglesumB = Ab / 180 * Math.PI
+        Dim radiansA, radiansB As Double
+        radiansA = Aa / 180 * Math.PI
+        radiansB = Ab / 180 * Math.PI
         Dim n As Integer = 0
         ' Bisection for the apex: y1 and y2 are the heights reached from each end of the known
         ' side at the two given angles, and they meet where the apex sits. The step halves on
@@ -406,8 +405,8 @@ Public Class FormIrrTriangle
                 MessageBox.Show("Incompatible input", "Error", MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 Return False
             End If
-            y1 = Math.Tan(anglesumA) * x1
-            y2 = Math.Tan(anglesumB) * (Alength - x1)
+            y1 = Math.Tan(radiansA) * x1
+            y2 = Math.Tan(radiansB) * (Alength - x1)
             rest = y1 - y2
             x /= 2
             If rest < 0 Then
@@ -421,8 +420,8 @@ Public Class FormIrrTriangle
         Dim b1, b2 As Double
         ' Each height over the sine of its angle gives the slanted side from that end to the apex.
         ' For a height of 5 at 45 degrees, b1 = 5 / 0.7071 = 7.071.
-        b1 = y1 / Math.Sin(anglesumA)
-        b2 = y2 / Math.Sin(anglesumB)
+        b1 = y1 / Math.Sin(radiansA)
+        b2 = y2 / Math.Sin(radiansB)
         Dim rc As Boolean = False
         ' b1 belongs to the end with angle Aa and b2 to the end with angle Ab. Each mapping puts
         ' them back in the a, b, c order that calculatetriangle expects.
@@ -474,16 +473,16 @@ Public Class FormIrrTriangle
     ''' <summary>
     ''' Moving focus also updates tb through the matching GotFocus handler.
     ''' </summary>
-    Private Sub ComboBoxSideA_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BoxSideA.SelectedIndexChanged
+    Private Sub BoxSideA_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BoxSideA.SelectedIndexChanged
         TextBoxSideA.Focus()
     End Sub
-    Private Sub ComboBoxSideB_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BoxSideB.SelectedIndexChanged
+    Private Sub BoxSideB_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BoxSideB.SelectedIndexChanged
         TextBoxSideB.Focus()
     End Sub
     Private Sub BoxSideC_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BoxSideC.SelectedIndexChanged
         TextBoxSideC.Focus()
     End Sub
-    Private Sub UndoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem2.Click
+    Private Sub UndoToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem2.Click
         Try
             If tb.CanUndo Then tb.Undo()
         Catch ex As Exception
@@ -505,7 +504,7 @@ Public Class FormIrrTriangle
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub CopyToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem2.Click
+    Private Sub CopyToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem2.Click
         Try
             If tb.SelectedText <> "" Then
                 Dim dataText As String = tb.SelectedText
@@ -514,7 +513,7 @@ Public Class FormIrrTriangle
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub PasteToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem2.Click
+    Private Sub PasteToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem2.Click
         Try
             If Clipboard.GetDataObject().GetDataPresent(DataFormats.Text) Then
                 Dim gettext As String = CStr(Clipboard.GetDataObject().GetData(DataFormats.Text))
