@@ -164,7 +164,7 @@ Partial Public Class Form1
     
 #End Region
 
-#Region "ccton"
+#Region "controls"
    
     Friend WithEvents ComboBoxDue As System.Windows.Forms.ComboBox
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
